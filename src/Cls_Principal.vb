@@ -1,0 +1,2 @@
+Partial Public Class Cls_Principal
+End Class

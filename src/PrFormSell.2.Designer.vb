@@ -1,0 +1,67 @@
+Partial Class PrFormSell
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents EcomNewOrderTimer As Timer
+    Friend WithEvents Timer_BlockScreen As Timer
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Items As Label
+
+    Friend WithEvents CATESLABEL As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents LABELTVQ As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents ULTIMOVUELTO As Label
+    Friend WithEvents LabelREbate As Label
+    Friend WithEvents Labe5 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents LabelSUBTOTAL As Label
+    Friend WithEvents LabelTPS As Label
+    Friend WithEvents LTotalTotal1 As Label
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents LUSUARIO As Label
+    Private WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Private WithEvents ButtonSalir As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ButtonEliminar As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ButtonAgregar As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ButtonMenos1 As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ButtonVender As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ButtonCancelar As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ExpandablePanel1 As DevComponents.DotNetBar.ExpandablePanel
+    Private WithEvents ButtonX24 As DevComponents.DotNetBar.ButtonX
+    Private WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Button3 As Button
+    Friend WithEvents TabControl3 As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents Button6 As Button
+    Friend WithEvents Button10 As Button
+    Friend WithEvents Button7 As Button
+    Friend WithEvents SAVEHOLD As Button
+    Friend WithEvents BotonEliminarHold As Button
+    Friend WithEvents ButtonHoldOn As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button13 As Button
+    Friend WithEvents NoDescuentoboton As Button
+    Friend WithEvents PorcenBoton As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents BACTH_LABEL As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents LabelOrderNumber As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents LABCASHIER As Label
+    Friend WithEvents LABELIDCASHIER As Label
+    Friend WithEvents Hora As Label
+    Friend WithEvents MessageLabel As Label
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents Button11 As Button
+    Friend WithEvents Label_transsacion As Label
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents OnlinemodeLabel As Label
+    Friend WithEvents Button14 As Button
+    Friend WithEvents NoBatchestosentRevenueLabel As Label
+    Friend WithEvents Informacion As RichTextBox
+    Friend WithEvents InfoMethod As Label
+End Class
