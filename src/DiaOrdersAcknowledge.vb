@@ -67,7 +67,7 @@ Public Class DiaOrdersAcknowledge
 
                 ' Display or process the string as needed
                 If acknowledgedString <> "" Then
-                    ShowMensaje(DataBase.GetLabel("TheOrderswereAcknoledged", acknowledgedString))
+                    ShowMensaje(DataBase.GetLabel("TheOrderswereAcknoledged", {acknowledgedString}))
                 End If
                 ' The alert only stops on an "OK" return; a failed reply or a parse error leaves
                 ' it repeating.

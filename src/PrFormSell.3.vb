@@ -156,7 +156,7 @@ Partial Public Class PrFormSell
             ' converts to 0 here, so blank rows skip this step.
             ndex = datagridview1.Rows(TotalTotalRows).Cells(8).Value
             If ndex <> 0 Then
-                For Each com In ArregloCombos
+                For Each com As StrutureCombos In ArregloCombos
                     If com.Combo_id = ndex Then
                         ' The running combo total is added once to SubTotal after all components
                         ' are read. Components with a zero total leave their tax flag unchanged.

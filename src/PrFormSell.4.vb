@@ -575,7 +575,7 @@ Partial Public Class PrFormSell
 
         Return
     End Sub
-    Private Sub CargarHolonOrdenes(ByVal datagridview1 As DataGridView)
+    Public Sub CargarHolonOrdenes(ByVal datagridview1 As DataGridView)
         Dim idproduct As Integer
         Dim Quantity As Integer
         Dim Cost As Double

@@ -565,7 +565,7 @@ Partial Public Class PrFormSell
     ''' </summary>
     Private Function Clear_Product_Combos(combo_id As Integer) As Boolean
         Dim filteredCombos As New List(Of StrutureCombos)()
-        For Each combo In ArregloCombos
+        For Each combo As StrutureCombos In ArregloCombos
             If combo.Combo_id <> combo_id Then
                 filteredCombos.Add(combo)
             End If
@@ -580,7 +580,7 @@ Partial Public Class PrFormSell
     ''' </summary>
     Private Function GetLastComboID() As Integer
         Dim lastComboId As Integer = 0
-        For Each combo In ArregloCombos
+        For Each combo As StrutureCombos In ArregloCombos
             lastComboId = combo.Combo_id
         Next
         Return lastComboId
@@ -591,7 +591,7 @@ Partial Public Class PrFormSell
     ''' </summary>
     Private Function GetNewComboID() As Integer
         Dim Maxcombo_id As Integer = 0
-        For Each combo In ArregloCombos
+        For Each combo As StrutureCombos In ArregloCombos
             If combo.Combo_id > Maxcombo_id Then
                 Maxcombo_id = combo.Combo_id
             End If
