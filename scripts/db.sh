@@ -90,7 +90,8 @@ cmd_start() {
   if server_pid >/dev/null && answers; then
     return 0
   fi
-  if pid="$(server_pid)"; then
+  local started=""
+  if server_pid >/dev/null; then
     # Started but not answering yet (another start in progress): just wait for it below.
     :
   else
@@ -105,6 +106,7 @@ cmd_start() {
         || { cat "$DB_DIR/install.log" >&2; die "mariadb-install-db failed"; }
     fi
     nohup "$MARIADBD" --no-defaults "${SERVER_OPTIONS[@]}" >/dev/null 2>&1 </dev/null &
+    started=$!
   fi
   local i
   for i in $(seq 1 120); do
@@ -112,7 +114,7 @@ cmd_start() {
       ensure_user
       return 0
     fi
-    if [ "$i" -gt 5 ] && ! server_pid >/dev/null && ! pgrep -f -- "--pid-file=$PID_FILE" >/dev/null 2>&1; then
+    if [ -n "$started" ] && ! kill -0 "$started" 2>/dev/null; then
       tail -n 30 "$LOG_FILE" >&2 2>/dev/null || true
       die "mariadbd did not start"
     fi

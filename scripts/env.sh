@@ -1,0 +1,37 @@
+#!/usr/bin/env bash
+# Sourced by scripts/test.sh and scripts/start.sh: what the program needs around it on this machine.
+#  - an X display (Xvfb on :99 unless DISPLAY is set),
+#  - time zone names: the code asks for the Windows id "Eastern Standard Time", so TZDIR points at a
+#    copy of the zone folder where that name links to America/Toronto,
+#  - the receipt printer: a CUPS-PDF queue named Norrolio (the printer name of the start-up rows),
+#    which writes each printed receipt as a PDF under $NORROLIO_RUN_DIR/pdf,
+#  - MariaDB with the schema and start-up rows (scripts/db.sh).
+ROOT="$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)"
+export NORROLIO_RUN_DIR="${NORROLIO_RUN_DIR:-/tmp/norrolio-run}"
+export MONO_IOMAP=all
+mkdir -p "$NORROLIO_RUN_DIR/qr" "$NORROLIO_RUN_DIR/pdf"
+
+if [ -z "${DISPLAY:-}" ]; then
+  export DISPLAY=:99
+  if ! xdpyinfo -display :99 >/dev/null 2>&1 && ! pgrep -f "Xvfb :99" >/dev/null; then
+    Xvfb :99 -screen 0 1366x900x24 >/dev/null 2>&1 &
+    sleep 2
+  fi
+fi
+
+TZ_COPY="$NORROLIO_RUN_DIR/zoneinfo"
+if [ ! -e "$TZ_COPY/Eastern Standard Time" ]; then
+  mkdir -p "$TZ_COPY"
+  for f in /usr/share/zoneinfo/*; do ln -sfn "$f" "$TZ_COPY/$(basename "$f")"; done
+  ln -sfn /usr/share/zoneinfo/America/Toronto "$TZ_COPY/Eastern Standard Time"
+fi
+export TZDIR="$TZ_COPY"
+
+if ! lpstat -p Norrolio >/dev/null 2>&1; then
+  sed -i "s#^Out .*#Out $NORROLIO_RUN_DIR/pdf#; s#^\#\?AnonDirName .*#AnonDirName $NORROLIO_RUN_DIR/pdf#" /etc/cups/cups-pdf.conf
+  pgrep -x cupsd >/dev/null || { /usr/sbin/cupsd; sleep 2; }
+  lpadmin -p Norrolio -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+  lpadmin -d Norrolio
+fi
+
+bash "$ROOT/scripts/db.sh" start >/dev/null

@@ -1,0 +1,81 @@
+Imports System.IO
+Imports MySql.Data.MySqlClient
+
+''' <summary>
+''' The program as a user starts it: the back-office stand-in running, a connection file, Principal
+''' shown and user 1 logged in. Also direct reads of the database for the checks.
+''' </summary>
+Public Module Programa
+    Public ReadOnly Raiz As String = If(Environment.GetEnvironmentVariable("NORROLIO_ROOT"), Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..")))
+    Public ReadOnly RunDir As String = If(Environment.GetEnvironmentVariable("NORROLIO_RUN_DIR"), "/tmp/norrolio-run")
+    Public Const Conexion As String = "userid=norrolio;password=norrolio;server=127.0.0.1;PORT=3307;database=norrolio;Connection Timeout=300"
+    Private backOffice As Process
+    Private iniciado As Boolean
+
+    Public ReadOnly Property P As Norrolio.Principal
+        Get
+            Return Norrolio.My.MyProject.Forms.Principal
+        End Get
+    End Property
+
+    ''' <summary>Starts the program once (call on the UI thread).</summary>
+    Public Sub Iniciar()
+        If iniciado Then Return
+        IniciarBackOffice()
+        Dim archivo As String = Path.Combine(RunDir, "ConfigConexion.txt")
+        Using w As New StreamWriter(archivo)
+            For Each dato In {"norrolio", "norrolio", "3307", "norrolio", "127.0.0.1"}
+                w.WriteLine(Norrolio.Codigos.Encriptar(dato))
+            Next
+        End Using
+        P.ConfigConexionFile = archivo
+        P.Show()
+        If Not P.Login("1", "1234") Then Throw New Exception("login failed")
+        iniciado = True
+    End Sub
+
+    Public ReadOnly Property BackOfficeData As String
+        Get
+            Return Path.Combine(RunDir, "backoffice-tests", "data.json")
+        End Get
+    End Property
+
+    Private Sub IniciarBackOffice()
+        Dim carpeta As String = Path.GetDirectoryName(BackOfficeData)
+        Directory.CreateDirectory(carpeta)
+        File.Copy(Path.Combine(Raiz, "stubs", "BackOffice", "data.json"), BackOfficeData, True)
+        backOffice = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Raiz, "stubs", "BackOffice", "bin", "Debug", "net48", "BackOffice.exe") & """ 8077 """ & BackOfficeData & """ """ & Path.Combine(carpeta, "photos") & """") With {.UseShellExecute = False})
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not backOffice.HasExited Then backOffice.Kill()
+        For i = 1 To 50
+            Try
+                Using c As New Net.WebClient()
+                    c.DownloadString("http://127.0.0.1:8077/apps/norrelix/api/contacts/getall?access_token=x")
+                End Using
+                Return
+            Catch ex As Exception
+                Threading.Thread.Sleep(200)
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>One value read from the database.</summary>
+    Public Function Valor(sql As String, ParamArray parametros() As Object) As Object
+        Using cn As New MySqlConnection(Conexion), cmd As New MySqlCommand(sql, cn)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Public Sub Ejecutar(sql As String, ParamArray parametros() As Object)
+        Using cn As New MySqlConnection(Conexion), cmd As New MySqlCommand(sql, cn)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+End Module
