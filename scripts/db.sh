@@ -6,7 +6,7 @@
 #   scripts/db.sh start   create the data directory if it is new, start mariadbd in the background and
 #                         wait until it answers; does nothing (and succeeds) when it already runs
 #   scripts/db.sh load    drop and create database `norrolio`, then load src/Database/schema.sql,
-#                         routines.sql and seed.sql (starts the server first if needed)
+#                         routines.sql, functions.sql and seed.sql (starts the server first if needed)
 #   scripts/db.sh stop    stop the server by its pid
 #
 # Settings (environment):
@@ -135,6 +135,7 @@ cmd_load() {
   root_sql -e "DROP DATABASE IF EXISTS \`$DB_NAME\`; CREATE DATABASE \`$DB_NAME\` CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;"
   root_sql "$DB_NAME" <"$SQL_DIR/schema.sql"
   root_sql "$DB_NAME" <"$SQL_DIR/routines.sql"
+  root_sql "$DB_NAME" <"$SQL_DIR/functions.sql"
   {
     echo "SET @machine = $(sql_quote "$machine");"
     echo "SET @run_dir = $(sql_quote "$run_dir");"

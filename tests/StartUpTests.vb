@@ -1,0 +1,62 @@
+Imports Norrolio
+
+''' <summary>
+''' The start: connection file, settings by machine name, login accepted and refused.
+''' </summary>
+Public Class StartUpTests
+
+    <Fact>
+    Public Sub Start_reads_the_connection_file_and_this_machine_settings()
+        Ui.Run(Sub()
+                   Programa.Iniciar()
+                   Dim p = Programa.P
+                   p.Coneccion = Nothing
+                   Codigos.ReadConfigConexionFile()
+                   Assert.Equal(Programa.Conexion, p.Coneccion)
+                   Assert.Equal(1, p.IdCashier)
+                   Assert.Equal("Norrolio", p.PrinterName)
+                   Assert.Equal(0.05D, p.PercentageTPS)
+                   Assert.Equal(0.09975D, p.PercentageTVQ)
+                   Assert.Equal("http://127.0.0.1:8077", p.BackOfficeURL)
+                   Assert.Equal(10, p.NORRELIX_SHIPMENT_PRODUCT.IDProduct)
+                   Assert.Equal("0000-0000-0001", p.RevenuQuebecIdentifiers.idapprl)
+                   Assert.Equal("Café Norrolio inc.", p.Mandatary.name)
+                   Assert.True(p.RevenueQuebecValid)
+                   Assert.StartsWith("UTC", p.WEBSRM_TIME_ZONE)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Login_accepts_the_right_password_and_logs_it()
+        Ui.Run(Sub()
+                   Programa.Iniciar()
+                   Dim antes = CLng(Programa.Valor("SELECT COUNT(*) FROM pos_audit_users WHERE users_id = '1'"))
+                   Assert.True(Programa.P.Login("1", "1234"))
+                   Assert.Equal("Marie Tremblay", Programa.P.CurrentUser.full_name)
+                   Assert.Equal("Marie Tremblay", Programa.P.LabelUser.Text)
+                   Assert.Equal("567891234RT0001", Programa.P.CurrentRevenueUser.GST)
+                   Assert.True(Programa.P.b14.Visible)
+                   Assert.Equal(antes + 1, CLng(Programa.Valor("SELECT COUNT(*) FROM pos_audit_users WHERE users_id = '1'")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Login_refuses_a_wrong_password_or_a_non_numeric_user()
+        Ui.Run(Sub()
+                   Programa.Iniciar()
+                   Ui.Expect("DiaMensaje", Sub(f) Ui.Click(f, "ButtonX1"))
+                   Assert.False(Programa.P.CheckUser("1", "nope"))
+                   Ui.Expect("DiaMensaje", Sub(f) Ui.Click(f, "ButtonX1"))
+                   Assert.False(Programa.P.CheckUser("abc", "1234"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub An_expired_password_asks_for_a_new_one_first()
+        Ui.Run(Sub()
+                   Programa.Iniciar()
+                   Ui.Expect("DiaPasswordChange", Sub(f) Ui.Click(f, "ButtonX1"))
+                   Assert.False(Programa.P.CheckUser("2", "abcd"))
+               End Sub)
+    End Sub
+End Class
