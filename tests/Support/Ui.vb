@@ -62,12 +62,15 @@ Public Module Ui
     End Sub
 
     ''' <summary>Clicks the named control of the form, as a user would.</summary>
-    Public Sub Click(form As Form, name As String)
-        Dim c As Control = form.Controls.Find(name, True).First()
-        If TypeOf c Is Button Then DirectCast(c, Button).PerformClick() Else c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    Public Sub Click(form As Control, name As String)
+        Click(form.Controls.Find(name, True).First())
     End Sub
 
-    Public Function Find(Of T As Control)(form As Form, name As String) As T
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Public Function Find(Of T As Control)(form As Control, name As String) As T
         Return DirectCast(form.Controls.Find(name, True).First(), T)
     End Function
 

@@ -1,0 +1,142 @@
+Imports Norrolio
+
+''' <summary>
+''' The sell screen: tiles, sizes, combos, variable prices, line changes, discounts, price change,
+''' training mode and the running totals.
+''' </summary>
+Public Class SellScreenTests
+
+    <Fact>
+    Public Sub Products_a_size_a_combo_and_a_variable_price_fill_the_cart_and_the_totals()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Venta.Tocar(v, 1)
+                   Venta.Tocar(v, 1)
+                   Ui.Expect("DiaTamano", Sub(f) Ui.Click(f.Controls.Find("FlowLayoutPanel1", True).First().Controls.Cast(Of Control).First(Function(c) CInt(c.Tag) = 5)))
+                   Venta.Tocar(v, 3)
+                   Ui.Expect("DiaCombos", Sub(f)
+                                              Ui.Find(Of DataGridView)(f, "DataGridView1").Rows.Add(8, 1, "Jus", 3)
+                                              Ui.Click(f, "ButtonX2")
+                                          End Sub)
+                   Venta.Tocar(v, 6)
+                   Venta.Teclear("3.50")
+                   Venta.Tocar(v, 7)
+
+                   Assert.Equal(4, v.DataGridView1.Rows.Count)
+                   Assert.Equal(2, CInt(Venta.Fila(v, 0).Cells(2).Value))
+                   Assert.Equal("Sandwich grand", Venta.Fila(v, 1).Cells(1).Value)
+                   Assert.NotEqual(0, CInt(Venta.Fila(v, 2).Cells(8).Value))
+                   Assert.Contains(v.ArregloCombos, Function(c) c.Combo_Product_id = 8 AndAlso c.Combo_id = CInt(Venta.Fila(v, 2).Cells(8).Value))
+                   Assert.Equal(3.5, CDbl(Venta.Fila(v, 3).Cells(5).Value))
+                   ' 2 x 2.50 + 8.50 + 9.99 + 3.50 = 26.99; TPS 1.35, TVQ 2.69.
+                   Assert.Equal("26,99", v.LabelSUBTOTAL.Text)
+                   Assert.Equal("1,35", v.LabelTPS.Text)
+                   Assert.Equal("2,69", v.LABELTVQ.Text)
+                   Assert.Equal("$ 31,03", v.LTotalTotal1.Text)
+                   Assert.True(Programa.P.Transsaction_Open)
+                   Venta.Limpiar(v)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Plus_minus_and_delete_change_the_lines()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Venta.Tocar(v, 1)
+                   Venta.Tocar(v, 9)
+                   v.DataGridView1.CurrentCell = v.DataGridView1(2, 0)
+                   Venta.Boton(v, "ButtonAgregar")
+                   Assert.Equal(2, CInt(Venta.Fila(v, 0).Cells(2).Value))
+                   Venta.Boton(v, "ButtonMenos1")
+                   Assert.Equal(1, CInt(Venta.Fila(v, 0).Cells(2).Value))
+                   Venta.Confirmar()
+                   Venta.Boton(v, "ButtonMenos1")
+                   Assert.Equal(1, v.DataGridView1.Rows.Count)
+                   Assert.Equal("Muffin", Venta.Fila(v, 0).Cells(1).Value)
+                   Venta.Confirmar()
+                   Venta.Boton(v, "ButtonEliminar")
+                   Assert.Equal(0, v.DataGridView1.Rows.Count)
+                   Assert.Equal("$ 0,00", v.LTotalTotal1.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_discount_lowers_the_subtotal_and_the_taxes()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Venta.Tocar(v, 1)
+                   Venta.Tocar(v, 1)
+                   Ui.Expect("DiaItemsDiscounts", Sub(f)
+                                                      Dim original = Ui.Find(Of DataGridView)(f, "DataGridOrderOriginal")
+                                                      original.CurrentCell = original(0, 0)
+                                                      Ui.Click(f, "ButtonX6")
+                                                      Ui.Click(f, "ButtonX6")
+                                                      Ui.Click(f, "ButtonX9")
+                                                      Ui.Click(f, "ButtonX2")
+                                                  End Sub)
+                   Venta.Boton(v, "PorcenBoton")
+                   ' 20 % off two coffees: 4.00, TPS 0.20, TVQ 0.40.
+                   Assert.Equal("4,00", v.LabelSUBTOTAL.Text)
+                   Assert.Equal("0,20", v.LabelTPS.Text)
+                   Assert.Equal("$ 4,60", v.LTotalTotal1.Text)
+                   Venta.Boton(v, "NoDescuentoboton")
+                   Assert.Equal("5,00", v.LabelSUBTOTAL.Text)
+                   Venta.Limpiar(v)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Taxes_stop_from_the_quantity_threshold()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   For i = 1 To 5
+                       Venta.Tocar(v, 2)
+                   Next
+                   ' Five doughnuts are taxed; the sixth makes the line zero-rated.
+                   Assert.Equal("0,38", v.LabelTPS.Text)
+                   Venta.Tocar(v, 2)
+                   Assert.Equal("9,00", v.LabelSUBTOTAL.Text)
+                   Assert.Equal("0,00", v.LabelTPS.Text)
+                   Assert.Equal("0,00", v.LABELTVQ.Text)
+                   Venta.Limpiar(v)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Changing_a_price_updates_the_line_and_the_catalogue()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Venta.Tocar(v, 9)
+                   Venta.Aceptar("DiaMensaje")
+                   Venta.Teclear("2.75")
+                   Ui.Expect("DiaYesNo", Sub(f) Ui.Click(f, "OK_Button"))
+                   Venta.Aceptar("DiaMensaje")
+                   Venta.Boton(v, "Button12")
+                   Assert.Equal(2.75, CDbl(Venta.Fila(v, 0).Cells(5).Value))
+                   Assert.Equal("2,75", v.LabelSUBTOTAL.Text)
+                   Assert.Equal(2.75D, CDec(Programa.Valor("SELECT JSON_VALUE(attributes, '$.price') FROM norrelix_products WHERE id = 9")))
+                   Programa.Ejecutar("UPDATE norrelix_products SET attributes = JSON_SET(attributes, '$.price', 2.25) WHERE id = 9")
+                   v.ArregloProductos(v.BuscarIndice(9)).Price = 2.25
+                   Venta.Limpiar(v)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Training_mode_switches_between_sales_only()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Venta.Boton(v, "Button14")
+                   Assert.True(Programa.P.NORRELIX_TrainingMode)
+                   Assert.Equal("Yes", Programa.P.NORRELIX_TrainingMode_string)
+                   Assert.Equal(Color.Red, v.BackColor)
+                   Venta.Tocar(v, 1)
+                   Venta.Aceptar("DiaMensaje")
+                   Venta.Boton(v, "Button14")
+                   Assert.True(Programa.P.NORRELIX_TrainingMode)
+                   Venta.Limpiar(v)
+                   Venta.Boton(v, "Button14")
+                   Assert.False(Programa.P.NORRELIX_TrainingMode)
+                   Assert.Equal(Color.Black, v.BackColor)
+               End Sub)
+    End Sub
+End Class
