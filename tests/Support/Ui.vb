@@ -8,8 +8,10 @@ Imports System.Threading
 Public Module Ui
     Private hilo As Thread
     Private marshal As Control
-    Private ReadOnly esperas As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
+    Private ReadOnly esperas As New List(Of Tuple(Of String, Action(Of Form), Boolean))
     Private ReadOnly inesperados As New List(Of String)
+    ' Dialogs expected from inside an action come before the ones expected earlier.
+    Private ReadOnly posiciones As New List(Of Integer)
 
     Private Sub Start()
         If hilo IsNot Nothing Then Return
@@ -51,9 +53,15 @@ Public Module Ui
     End Sub
 
     ''' <summary>The next dialog named formName gets action (called on the UI thread).</summary>
-    Public Sub Expect(formName As String, action As Action(Of Form))
+    Public Sub Expect(formName As String, action As Action(Of Form), Optional opcional As Boolean = False)
         SyncLock esperas
-            esperas.Enqueue(New KeyValuePair(Of String, Action(Of Form))(formName, action))
+            If posiciones.Count > 0 Then
+                Dim i As Integer = Math.Min(posiciones.Last(), esperas.Count)
+                esperas.Insert(i, Tuple.Create(formName, action, opcional))
+                posiciones(posiciones.Count - 1) = i + 1
+            Else
+                esperas.Add(Tuple.Create(formName, action, opcional))
+            End If
         End SyncLock
     End Sub
 
@@ -68,6 +76,10 @@ Public Module Ui
 
     Public Sub Click(c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Public Sub MouseClick(c As Control)
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
     End Sub
 
     Public Function Find(Of T As Control)(form As Control, name As String) As T
@@ -92,9 +104,30 @@ Public Module Ui
                                    End If
                                    Dim nombre As String = If(abierto.Name <> "", abierto.Name, abierto.GetType().Name)
                                    SyncLock esperas
-                                       If esperas.Count > 0 AndAlso esperas.Peek().Key = nombre Then
-                                           Dim accion = esperas.Dequeue().Value
-                                           abierto.BeginInvoke(Sub() accion(abierto))
+                                       ' Optional dialogs (those that may close by themselves) are
+                                       ' skipped when a later expected one shows up.
+                                       Dim i As Integer = 0
+                                       While i < esperas.Count AndAlso esperas(i).Item1 <> nombre AndAlso esperas(i).Item3
+                                           i += 1
+                                       End While
+                                       If i < esperas.Count AndAlso esperas(i).Item1 = nombre Then
+                                           Dim accion = esperas(i).Item2
+                                           esperas.RemoveRange(0, i + 1)
+                                           For k = 0 To posiciones.Count - 1
+                                               posiciones(k) = Math.Max(0, posiciones(k) - (i + 1))
+                                           Next
+                                           abierto.BeginInvoke(Sub()
+                                                                   SyncLock esperas
+                                                                       posiciones.Add(0)
+                                                                   End SyncLock
+                                                                   Try
+                                                                       accion(abierto)
+                                                                   Finally
+                                                                       SyncLock esperas
+                                                                           posiciones.RemoveAt(posiciones.Count - 1)
+                                                                       End SyncLock
+                                                                   End Try
+                                                               End Sub)
                                            visto = Nothing
                                        ElseIf (DateTime.Now - desde).TotalSeconds > 8 Then
                                            inesperados.Add(nombre & " " & abierto.Text & " " & String.Join(" ", abierto.Controls.Cast(Of Control).Select(Function(c) c.Text)))

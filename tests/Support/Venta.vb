@@ -55,3 +55,47 @@ Public Module Venta
         Ui.Expect(nombre, Sub(f) Ui.Click(f, "ButtonX1"))
     End Sub
 End Module
+
+Public Module Cobro
+    ''' <summary>The receipt dialog after a sale (it also closes by itself).</summary>
+    Public Sub Recibo()
+        Ui.Expect("DiaRecibo", Sub(f) Ui.Click(f, "ButtonX2"), True)
+    End Sub
+
+    ''' <summary>Pays the cart with one tender through the pay button; billete is the note button.</summary>
+    Public Sub Pagar(v As PrFormSell, tender As String, Optional billete As String = Nothing)
+        Ui.Expect("DiaTipoPago", Sub(f) Ui.Click(f, "Button" & tender))
+        Ui.Expect("DiaPayByCash", Sub(f)
+                                      If billete Is Nothing Then Ui.Click(f, "OK_Button") Else Ui.Click(f, billete)
+                                      Ui.Click(f, "ButtonX2")
+                                  End Sub)
+        Venta.Confirmar()
+        Recibo()
+        Venta.Boton(v, "ButtonVender")
+    End Sub
+
+    Public Function UltimaVenta() As Integer
+        Return CInt(Programa.Valor("SELECT IFNULL(MAX(idpurchase), 0) FROM pos_purchases WHERE idcashier = 1"))
+    End Function
+
+    Public Function Campo(idpurchase As Integer, columna As String) As Object
+        Return Programa.Valor("SELECT " & columna & " FROM pos_purchases WHERE idcashier = 1 AND idpurchase = @p0", idpurchase)
+    End Function
+
+    ''' <summary>The text of the newest printed receipt (a CUPS-PDF file) after the given time.</summary>
+    Public Function UltimoPdf(desde As DateTime) As String
+        Dim carpeta As String = IO.Path.Combine(Programa.RunDir, "pdf")
+        For i = 1 To 60
+            Dim archivo = IO.Directory.GetFiles(carpeta, "*.pdf").Select(Function(a) New IO.FileInfo(a)).Where(Function(a) a.LastWriteTime >= desde AndAlso a.Length > 0).OrderBy(Function(a) a.LastWriteTime).LastOrDefault()
+            If archivo IsNot Nothing Then
+                Threading.Thread.Sleep(500)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & archivo.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Return texto
+            End If
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+End Module
