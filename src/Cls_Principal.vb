@@ -295,9 +295,11 @@ Partial Public Class Principal
         PendingRevenue.Text = If(pending > 0, GetLabel("pending_transs_rq", Nothing) & ": " & pending, "")
     End Sub
 
+    ''' <summary>
+    ''' Appends an empty row, whatever the grid's columns, for the caller to fill.
+    ''' </summary>
     Public Sub FilaVacia(DataGridView1 As DataGridView)
-        Dim row0() As String = {"", Nothing, "", "", "", ""}
-        DataGridView1.Rows.Add(row0)
+        DataGridView1.Rows.Add()
     End Sub
 
     ''' <summary>

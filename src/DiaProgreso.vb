@@ -248,9 +248,9 @@ Public Class DiaProgreso
         If Consulta.State = ConnectionState.Open Then
             Consulta.Close()
         End If
-        ' Disposes the splash inside its own Load, on both success and error; the Load handler
-        ' still goes on to load contacts.
-        Dispose()
+        ' Closes the splash inside its own Load, on both success and error; the Load handler
+        ' still goes on to load contacts. Disposing it here would break ShowDialog.
+        Close()
     End Sub
 
 

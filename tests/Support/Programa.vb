@@ -41,22 +41,29 @@ Public Module Programa
     End Property
 
     Private Sub IniciarBackOffice()
+        If BackOfficeResponde() Then Return
         Dim carpeta As String = Path.GetDirectoryName(BackOfficeData)
         Directory.CreateDirectory(carpeta)
         File.Copy(Path.Combine(Raiz, "stubs", "BackOffice", "data.json"), BackOfficeData, True)
-        backOffice = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Raiz, "stubs", "BackOffice", "bin", "Debug", "net48", "BackOffice.exe") & """ 8077 """ & BackOfficeData & """ """ & Path.Combine(carpeta, "photos") & """") With {.UseShellExecute = False})
+        Dim exe As String = Path.Combine(Raiz, "stubs", "BackOffice", "bin", "Debug", "net48", "BackOffice.exe")
+        backOffice = Process.Start(New ProcessStartInfo("bash", "-c ""exec mono '" & exe & "' 8077 '" & BackOfficeData & "' '" & Path.Combine(carpeta, "photos") & "' >'" & Path.Combine(carpeta, "backoffice.log") & "' 2>&1""") With {.UseShellExecute = False})
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not backOffice.HasExited Then backOffice.Kill()
         For i = 1 To 50
-            Try
-                Using c As New Net.WebClient()
-                    c.DownloadString("http://127.0.0.1:8077/apps/norrelix/api/contacts/getall?access_token=x")
-                End Using
-                Return
-            Catch ex As Exception
-                Threading.Thread.Sleep(200)
-            End Try
+            If BackOfficeResponde() Then Return
+            Threading.Thread.Sleep(200)
         Next
     End Sub
+
+    Private Function BackOfficeResponde() As Boolean
+        Try
+            Using c As New Net.WebClient()
+                c.DownloadString("http://127.0.0.1:8077/apps/norrelix/api/contacts/getall?access_token=x")
+            End Using
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 
     ''' <summary>One value read from the database.</summary>
     Public Function Valor(sql As String, ParamArray parametros() As Object) As Object

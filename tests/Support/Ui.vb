@@ -86,6 +86,17 @@ Public Module Ui
         Return DirectCast(form.Controls.Find(name, True).First(), T)
     End Function
 
+    ''' <summary>The texts a dialog shows, for the failure message.</summary>
+    Private Function Textos(c As Control) As IEnumerable(Of String)
+        Dim propios As New List(Of String)
+        For Each nombreCampo In {"Message", "Mensaje"}
+            Dim f = c.GetType().GetField(nombreCampo)
+            If f IsNot Nothing Then propios.Add(Convert.ToString(f.GetValue(c)))
+        Next
+        If c.Text <> "" Then propios.Add(c.Text)
+        Return propios.Concat(c.Controls.Cast(Of Control).SelectMany(Function(h) Textos(h)))
+    End Function
+
     Private Sub Vigilar()
         Dim visto As Form = Nothing
         Dim desde As DateTime = DateTime.Now
@@ -130,7 +141,7 @@ Public Module Ui
                                                                End Sub)
                                            visto = Nothing
                                        ElseIf (DateTime.Now - desde).TotalSeconds > 8 Then
-                                           inesperados.Add(nombre & " " & abierto.Text & " " & String.Join(" ", abierto.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                           inesperados.Add(nombre & " " & abierto.Text & " " & String.Join(" ", Textos(abierto)))
                                            abierto.BeginInvoke(Sub() abierto.Close())
                                            visto = Nothing
                                        End If
