@@ -13,6 +13,7 @@
 #   NORROLIO_DB_DIR   data directory          default /tmp/norrolio-db
 #   NORROLIO_RUN_DIR  program's run directory default /tmp/norrolio-run (receipt QR files go in qr/)
 #   NORROLIO_DB_PORT  TCP port                default 3307
+#   NORROLIO_BO_PORT  port of the back-office stand-in the start-up rows point at, default 8077
 #   NORROLIO_MACHINE  machine name of the cashier row, default `hostname` (what Environment.MachineName
 #                     gives under Mono)
 # Connection: server=127.0.0.1 port=3307 database=norrolio user=norrolio password=norrolio.
@@ -140,6 +141,7 @@ cmd_load() {
     echo "SET @machine = $(sql_quote "$machine");"
     echo "SET @run_dir = $(sql_quote "$run_dir");"
     echo "SET @root = $(sql_quote "$ROOT");"
+    echo "SET @backoffice = $(sql_quote "http://127.0.0.1:${NORROLIO_BO_PORT:-8077}");"
     cat "$SQL_DIR/seed.sql"
   } | root_sql "$DB_NAME"
   ensure_user

@@ -34,4 +34,6 @@ if ! lpstat -p Norrolio >/dev/null 2>&1; then
   lpadmin -d Norrolio
 fi
 
+export NORROLIO_PDF_DIR="$(sed -n 's/^Out //p' /etc/cups/cups-pdf.conf)"
+
 bash "$ROOT/scripts/db.sh" start >/dev/null

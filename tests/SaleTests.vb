@@ -22,10 +22,10 @@ Public Class SaleTests
                    Assert.Equal((recibo + 1).ToString, v.LabelOrderNumber.Text)
                End Sub)
         Assert.Equal("CASH", Cobro.Campo(recibo, "typepayment"))
-        Assert.Equal(5.46D, Cobro.Campo(recibo, "total"))
-        Assert.Equal(4.55D, Cobro.Campo(recibo, "vuelto"))
-        Assert.Equal(-0.01D, Cobro.Campo(recibo, "adjustment"))
-        Assert.Equal(5.45D, Cobro.Campo(recibo, "totalcash"))
+        Assert.Equal(5.46D, CDec(Cobro.Campo(recibo, "total")))
+        Assert.Equal(4.55D, CDec(Cobro.Campo(recibo, "vuelto")))
+        Assert.Equal(-0.01D, CDec(Cobro.Campo(recibo, "adjustment")))
+        Assert.Equal(5.45D, CDec(Cobro.Campo(recibo, "totalcash")))
         Assert.Equal(2L, CLng(Programa.Valor("SELECT COUNT(*) FROM pos_purchases_det WHERE idcashier = 1 AND idpurchase = @p0", recibo)))
         Assert.Equal("Yes", Cobro.Campo(recibo, "SentToRevenueQuebec"))
         Assert.Equal("Yes", Cobro.Campo(recibo, "printed"))
@@ -56,9 +56,9 @@ Public Class SaleTests
                    recibo = Cobro.UltimaVenta()
                End Sub)
         Assert.Equal("OTHER", Cobro.Campo(recibo, "typepayment"))
-        Assert.Equal(3D, Cobro.Campo(recibo, "totaldebit"))
-        Assert.Equal(1.6D, Cobro.Campo(recibo, "totalcash"))
-        Assert.Equal(4.6D, Cobro.Campo(recibo, "total"))
+        Assert.Equal(3D, CDec(Cobro.Campo(recibo, "totaldebit")))
+        Assert.Equal(1.6D, CDec(Cobro.Campo(recibo, "totalcash")))
+        Assert.Equal(4.6D, CDec(Cobro.Campo(recibo, "total")))
     End Sub
 
     <Fact>
@@ -97,6 +97,6 @@ Public Class SaleTests
         Assert.Equal(original + 1, nuevo)
         Assert.Equal("CREDIT", Cobro.Campo(nuevo, "typepayment"))
         Assert.Equal(original, CInt(Cobro.Campo(nuevo, "idpurchase_ref")))
-        Assert.Equal(Cobro.Campo(original, "total"), Cobro.Campo(nuevo, "totalcredit"))
+        Assert.Equal(CDec(Cobro.Campo(original, "total")), CDec(Cobro.Campo(nuevo, "totalcredit")))
     End Sub
 End Class

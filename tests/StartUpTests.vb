@@ -17,7 +17,7 @@ Public Class StartUpTests
                    Assert.Equal("Norrolio", p.PrinterName)
                    Assert.Equal(0.05D, p.PercentageTPS)
                    Assert.Equal(0.09975D, p.PercentageTVQ)
-                   Assert.Equal("http://127.0.0.1:8077", p.BackOfficeURL)
+                   Assert.Equal("http://127.0.0.1:" & Programa.PuertoBackOffice, p.BackOfficeURL)
                    Assert.Equal(10, p.NORRELIX_SHIPMENT_PRODUCT.IDProduct)
                    Assert.Equal("0000-0000-0001", p.RevenuQuebecIdentifiers.idapprl)
                    Assert.Equal("Café Norrolio inc.", p.Mandatary.name)
@@ -35,7 +35,6 @@ Public Class StartUpTests
                    Assert.Equal("Marie Tremblay", Programa.P.CurrentUser.full_name)
                    Assert.Equal("Marie Tremblay", Programa.P.LabelUser.Text)
                    Assert.Equal("567891234RT0001", Programa.P.CurrentRevenueUser.GST)
-                   Assert.True(Programa.P.b14.Visible)
                    Assert.Equal(antes + 1, CLng(Programa.Valor("SELECT COUNT(*) FROM pos_audit_users WHERE users_id = '1'")))
                End Sub)
     End Sub

@@ -1,6 +1,7 @@
 -- Start-up rows: the plainest set that lets the program start, sell and report.
 -- The loader sets @machine (the machine name, as Environment.MachineName gives it), @run_dir (the
--- program's run folder, with a trailing slash) and @root (the project folder) before this file.
+-- program's run folder, with a trailing slash), @root (the project folder) and @backoffice (the
+-- back office's base address, the stand-in on this machine) before this file.
 
 SET NAMES utf8mb4;
 
@@ -9,10 +10,10 @@ INSERT INTO norrelix_parameters (attributes) VALUES
   (JSON_OBJECT('name', 'PercentageTPS', 'value', '0.05')),
   (JSON_OBJECT('name', 'PercentageTVQ', 'value', '0.09975')),
   (JSON_OBJECT('name', 'Idioma', 'value', '1')),
-  (JSON_OBJECT('name', 'BackOfficeURL', 'value', 'http://127.0.0.1:8077')),
-  (JSON_OBJECT('name', 'MY_CMS_URL', 'value', 'http://127.0.0.1:8077')),
+  (JSON_OBJECT('name', 'BackOfficeURL', 'value', @backoffice)),
+  (JSON_OBJECT('name', 'MY_CMS_URL', 'value', @backoffice)),
   (JSON_OBJECT('name', 'My_WebStore', 'value', '1')),
-  (JSON_OBJECT('name', 'PhotoFilePathNorreLix', 'value', 'http://127.0.0.1:8077/photos/')),
+  (JSON_OBJECT('name', 'PhotoFilePathNorreLix', 'value', CONCAT(@backoffice, '/photos/'))),
   (JSON_OBJECT('name', 'ReceiptsQrPath', 'value', CONCAT(@run_dir, 'qr/'))),
   (JSON_OBJECT('name', 'printer_font', 'value', 'DejaVu Sans Mono')),
   (JSON_OBJECT('name', 'logo_print', 'value', 'No')),

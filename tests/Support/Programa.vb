@@ -8,7 +8,9 @@ Imports MySql.Data.MySqlClient
 Public Module Programa
     Public ReadOnly Raiz As String = If(Environment.GetEnvironmentVariable("NORROLIO_ROOT"), Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..")))
     Public ReadOnly RunDir As String = If(Environment.GetEnvironmentVariable("NORROLIO_RUN_DIR"), "/tmp/norrolio-run")
-    Public Const Conexion As String = "userid=norrolio;password=norrolio;server=127.0.0.1;PORT=3307;database=norrolio;Connection Timeout=300"
+    Public ReadOnly PuertoBase As String = If(Environment.GetEnvironmentVariable("NORROLIO_DB_PORT"), "3307")
+    Public ReadOnly PuertoBackOffice As String = If(Environment.GetEnvironmentVariable("NORROLIO_BO_PORT"), "8077")
+    Public ReadOnly Conexion As String = "userid=norrolio;password=norrolio;server=127.0.0.1;PORT=" & PuertoBase & ";database=norrolio;Connection Timeout=300"
     Private backOffice As Process
     Private iniciado As Boolean
 
@@ -24,7 +26,7 @@ Public Module Programa
         IniciarBackOffice()
         Dim archivo As String = Path.Combine(RunDir, "ConfigConexion.txt")
         Using w As New StreamWriter(archivo)
-            For Each dato In {"norrolio", "norrolio", "3307", "norrolio", "127.0.0.1"}
+            For Each dato In {"norrolio", "norrolio", PuertoBase, "norrolio", "127.0.0.1"}
                 w.WriteLine(Norrolio.Codigos.Encriptar(dato))
             Next
         End Using
@@ -46,7 +48,7 @@ Public Module Programa
         Directory.CreateDirectory(carpeta)
         File.Copy(Path.Combine(Raiz, "stubs", "BackOffice", "data.json"), BackOfficeData, True)
         Dim exe As String = Path.Combine(Raiz, "stubs", "BackOffice", "bin", "Debug", "net48", "BackOffice.exe")
-        backOffice = Process.Start(New ProcessStartInfo("bash", "-c ""exec mono '" & exe & "' 8077 '" & BackOfficeData & "' '" & Path.Combine(carpeta, "photos") & "' >'" & Path.Combine(carpeta, "backoffice.log") & "' 2>&1""") With {.UseShellExecute = False})
+        backOffice = Process.Start(New ProcessStartInfo("bash", "-c ""exec mono '" & exe & "' " & PuertoBackOffice & " '" & BackOfficeData & "' '" & Path.Combine(carpeta, "photos") & "' >'" & Path.Combine(carpeta, "backoffice.log") & "' 2>&1""") With {.UseShellExecute = False})
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not backOffice.HasExited Then backOffice.Kill()
         For i = 1 To 50
             If BackOfficeResponde() Then Return
@@ -57,7 +59,7 @@ Public Module Programa
     Private Function BackOfficeResponde() As Boolean
         Try
             Using c As New Net.WebClient()
-                c.DownloadString("http://127.0.0.1:8077/apps/norrelix/api/contacts/getall?access_token=x")
+                c.DownloadString("http://127.0.0.1:" & PuertoBackOffice & "/apps/norrelix/api/contacts/getall?access_token=x")
             End Using
             Return True
         Catch ex As Exception

@@ -84,7 +84,7 @@ Public Module Cobro
 
     ''' <summary>The text of the newest printed receipt (a CUPS-PDF file) after the given time.</summary>
     Public Function UltimoPdf(desde As DateTime) As String
-        Dim carpeta As String = IO.Path.Combine(Programa.RunDir, "pdf")
+        Dim carpeta As String = If(Environment.GetEnvironmentVariable("NORROLIO_PDF_DIR"), IO.Path.Combine(Programa.RunDir, "pdf"))
         For i = 1 To 60
             Dim archivo = IO.Directory.GetFiles(carpeta, "*.pdf").Select(Function(a) New IO.FileInfo(a)).Where(Function(a) a.LastWriteTime >= desde AndAlso a.Length > 0).OrderBy(Function(a) a.LastWriteTime).LastOrDefault()
             If archivo IsNot Nothing Then
