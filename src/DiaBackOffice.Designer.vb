@@ -25,7 +25,6 @@ Partial Class DiaBackOffice
         Me.ButtonDate = New DevComponents.DotNetBar.ButtonX()
         Me.ButtonLogo = New DevComponents.DotNetBar.ButtonX()
         Me.ButtonWeb = New DevComponents.DotNetBar.ButtonX()
-        Me.ButtonTempBills = New DevComponents.DotNetBar.ButtonX()
         Me.Cancel_Button = New DevComponents.DotNetBar.ButtonX()
         Me.SuspendLayout()
         '
@@ -101,15 +100,6 @@ Partial Class DiaBackOffice
         Me.ButtonWeb.Text = "Web"
         Me.Controls.Add(Me.ButtonWeb)
         '
-        'ButtonTempBills
-        '
-        Me.ButtonTempBills.Location = New System.Drawing.Point(12, 312)
-        Me.ButtonTempBills.Name = "ButtonTempBills"
-        Me.ButtonTempBills.Size = New System.Drawing.Size(220, 65)
-        Me.ButtonTempBills.TabIndex = 8
-        Me.ButtonTempBills.Text = "Factures temporaires"
-        Me.Controls.Add(Me.ButtonTempBills)
-        '
         'Cancel_Button
         '
         Me.Cancel_Button.Location = New System.Drawing.Point(242, 312)
@@ -138,6 +128,5 @@ Partial Class DiaBackOffice
     Friend WithEvents ButtonDate As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ButtonLogo As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ButtonWeb As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents ButtonTempBills As DevComponents.DotNetBar.ButtonX
     Friend WithEvents Cancel_Button As DevComponents.DotNetBar.ButtonX
 End Class

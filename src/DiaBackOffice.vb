@@ -43,10 +43,6 @@ Public Class DiaBackOffice
         Abrir(New DiaPopUpWeb)
     End Sub
 
-    Private Sub ButtonTempBills_Click(sender As Object, e As EventArgs) Handles ButtonTempBills.Click
-        Abrir(New DiaPendingTempBills)
-    End Sub
-
     Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
