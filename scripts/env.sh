@@ -14,7 +14,7 @@ mkdir -p "$NORROLIO_RUN_DIR/qr" "$NORROLIO_RUN_DIR/pdf"
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:99
   if ! xdpyinfo -display :99 >/dev/null 2>&1 && ! pgrep -f "Xvfb :99" >/dev/null; then
-    Xvfb :99 -screen 0 1366x900x24 >/dev/null 2>&1 &
+    Xvfb :99 -screen 0 1920x1080x24 >/dev/null 2>&1 &
     sleep 2
   fi
 fi

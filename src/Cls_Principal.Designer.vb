@@ -115,6 +115,8 @@ Partial Public Class Principal
         '
         'ButtonLogin
         '
+        Me.ButtonLogin.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+        Me.ButtonLogin.ForeColor = System.Drawing.Color.White
         Me.ButtonLogin.Location = New System.Drawing.Point(210, 100)
         Me.ButtonLogin.Name = "ButtonLogin"
         Me.ButtonLogin.Size = New System.Drawing.Size(250, 50)
@@ -135,6 +137,8 @@ Partial Public Class Principal
         'b14
         '
         Me.b14.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!)
+        Me.b14.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+        Me.b14.ForeColor = System.Drawing.Color.White
         Me.b14.Location = New System.Drawing.Point(0, 0)
         Me.b14.Name = "b14"
         Me.b14.Size = New System.Drawing.Size(300, 80)
@@ -142,6 +146,8 @@ Partial Public Class Principal
         '
         'ButtonOpenCashier
         '
+        Me.ButtonOpenCashier.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+        Me.ButtonOpenCashier.ForeColor = System.Drawing.Color.White
         Me.ButtonOpenCashier.Location = New System.Drawing.Point(320, 0)
         Me.ButtonOpenCashier.Name = "ButtonOpenCashier"
         Me.ButtonOpenCashier.Size = New System.Drawing.Size(300, 80)
@@ -149,6 +155,8 @@ Partial Public Class Principal
         '
         'ButtonCloseCashier
         '
+        Me.ButtonCloseCashier.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+        Me.ButtonCloseCashier.ForeColor = System.Drawing.Color.White
         Me.ButtonCloseCashier.Location = New System.Drawing.Point(320, 100)
         Me.ButtonCloseCashier.Name = "ButtonCloseCashier"
         Me.ButtonCloseCashier.Size = New System.Drawing.Size(300, 80)
@@ -156,6 +164,8 @@ Partial Public Class Principal
         '
         'ButtonLogout
         '
+        Me.ButtonLogout.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+        Me.ButtonLogout.ForeColor = System.Drawing.Color.White
         Me.ButtonLogout.Location = New System.Drawing.Point(0, 100)
         Me.ButtonLogout.Name = "ButtonLogout"
         Me.ButtonLogout.Size = New System.Drawing.Size(300, 80)
@@ -163,6 +173,8 @@ Partial Public Class Principal
         '
         'ButtonExit
         '
+        Me.ButtonExit.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+        Me.ButtonExit.ForeColor = System.Drawing.Color.White
         Me.ButtonExit.Location = New System.Drawing.Point(560, 340)
         Me.ButtonExit.Name = "ButtonExit"
         Me.ButtonExit.Size = New System.Drawing.Size(100, 40)
