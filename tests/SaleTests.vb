@@ -62,6 +62,23 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub An_e_commerce_company_payment_records_the_company_and_the_amount()
+        Dim recibo As Integer
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Venta.Tocar(v, 8)
+                   Ui.Expect("DiaTipoPago", Sub(f) Ui.Click(f, "ButtonEcom"))
+                   Ui.Expect("DiaPaymentTypeEcom", Sub(f) Ui.Click(f.Controls.Find("FlowLayoutPanel1", True).First().Controls.Cast(Of Control).First(Function(c) CStr(c.Tag) = "UBER")))
+                   Cobro.Recibo()
+                   Venta.Boton(v, "ButtonVender")
+                   recibo = Cobro.UltimaVenta()
+               End Sub)
+        Assert.Equal("UBER", Cobro.Campo(recibo, "typepayment"))
+        Assert.Equal(2.3D, CDec(Cobro.Campo(recibo, "totalecom")))
+        Assert.Equal(0D, CDec(Cobro.Campo(recibo, "totalcash")))
+    End Sub
+
+    <Fact>
     Public Sub Cancel_voids_an_entered_transaction_and_clears_an_empty_one()
         Ui.Run(Sub()
                    Dim v = Venta.Abrir()

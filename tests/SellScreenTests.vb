@@ -35,6 +35,10 @@ Public Class SellScreenTests
                    Assert.Equal("2,69", v.LABELTVQ.Text)
                    Assert.Equal("$ 31,03", v.LTotalTotal1.Text)
                    Assert.True(Programa.P.Transsaction_Open)
+                   ' Clicking the combo's row shows its components.
+                   v.DataGridView1.CurrentCell = v.DataGridView1(1, 2)
+                   GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.DataGridView1, {New DataGridViewCellEventArgs(1, 2)})
+                   Assert.Contains("Muffin", v.Informacion.Text)
                    Venta.Limpiar(v)
                End Sub)
     End Sub

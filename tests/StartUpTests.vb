@@ -40,6 +40,20 @@ Public Class StartUpTests
     End Sub
 
     <Fact>
+    Public Sub Leaving_the_sell_screen_brings_the_main_window_back()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Assert.False(Programa.P.Visible)
+                   Assert.False(Programa.P.b14.Enabled)
+                   Venta.Confirmar()
+                   Venta.Boton(v, "ButtonSalir")
+                   Assert.True(v.IsDisposed)
+                   Assert.True(Programa.P.Visible)
+                   Assert.True(Programa.P.b14.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Login_refuses_a_wrong_password_or_a_non_numeric_user()
         Ui.Run(Sub()
                    Programa.Iniciar()
