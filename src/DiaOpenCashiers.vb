@@ -124,17 +124,17 @@ Public Class DiaOpenCashiers
     Private Sub VInitialCash_TextChanged(sender As Object, e As EventArgs) Handles VInitialCash.MouseClick
         Dim numero As Double
         numero = Val(sender.text.ToString)
-        DialogoNumeroDecimal(numero)
+        sender.Text = DialogoNumeroDecimal(numero)
     End Sub
     Private Sub vGoal_TextChanged(sender As Object, e As EventArgs) Handles vGoal.MouseClick
         Dim numero As Double
         numero = Val(sender.text.ToString)
-        DialogoNumeroDecimal(numero)
+        sender.Text = DialogoNumeroDecimal(numero)
     End Sub
     Private Sub withdrawal_TextChanged(sender As Object, e As EventArgs) Handles Withdrawal.MouseClick
         Dim numero As Double
         numero = Val(sender.text.ToString)
-        DialogoNumeroDecimal(numero)
+        sender.Text = DialogoNumeroDecimal(numero)
     End Sub
     ''' <summary>
     ''' A recount zeroes every count before the boxes are enabled, so the count always starts from
