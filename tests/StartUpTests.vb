@@ -47,9 +47,9 @@ Public Class StartUpTests
                    Assert.False(Programa.P.b14.Enabled)
                    Venta.Confirmar()
                    Venta.Boton(v, "ButtonSalir")
-                   Assert.True(v.IsDisposed)
-                   Assert.True(Programa.P.Visible)
-                   Assert.True(Programa.P.b14.Enabled)
+                   Assert.True(v.IsDisposed, "sell screen closed")
+                   Assert.True(Programa.P.Visible, "main window shown")
+                   Assert.True(Programa.P.b14.Enabled, "sell button enabled")
                End Sub)
     End Sub
 
