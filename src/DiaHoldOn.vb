@@ -185,6 +185,28 @@ Public Class DiaHoldOn
         ControllerEpson.cmdPrint_Click()
     End Sub
 
+    ''' <summary>
+    ''' The delete icon: deletes the selected hold after confirmation and lists the others (with
+    ''' none left, OK returns no hold). BorrarHoldOn deletes the hold named by
+    ''' Principal.ACTUALHOLDON, which gets its own value back afterwards.
+    ''' </summary>
+    Private Sub ButtonX5_Click(sender As Object, e As EventArgs) Handles ButtonX5.Click
+        If DataGridView1.Rows.Count = 0 Then Exit Sub
+        Dim form As New DiaSeguro
+        form.Label1.Text = DataBase.GetLabel("msg_delete_holdon", Nothing) & " " & Persona
+        If form.ShowDialog = DialogResult.OK Then
+            Dim holdActual As String = Principal.ACTUALHOLDON
+            Principal.ACTUALHOLDON = Persona
+            DatabaseSql.BorrarHoldOn(Persona)
+            Principal.ACTUALHOLDON = holdActual
+            DataGridView1.Rows.Clear()
+            IMPRI.Text = ""
+            Persona = Nothing
+            CargarHoldOnes(Principal.IdCashier)
+        End If
+        form.Dispose()
+    End Sub
+
     Private Sub PanelEx1_Click(sender As Object, e As EventArgs) Handles PanelEx1.Click
 
     End Sub

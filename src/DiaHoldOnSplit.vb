@@ -246,6 +246,9 @@ Public Class DiaHoldOnSplit
 
         Dim NamePersona As New DiaHoldOnName
 
+        ' ACTUALHOLDON names the hold being saved while the name dialog checks it and BorrarHoldOn
+        ' deletes it, and gets its own value back at the end.
+        Dim holdActual As String = Principal.ACTUALHOLDON
         Principal.ACTUALHOLDON = Persona
         NamePersona.HoldName.Text = Persona
         NamePersona.HoldName.Enabled = False
@@ -301,6 +304,9 @@ Public Class DiaHoldOnSplit
 
                     Next
                     '-----------------------------------------------------------
+                    Sql_Cmd = New MySql.Data.MySqlClient.MySqlCommand("CALL NORRELIX_CREATE_HOLD_ON_TEXT(@name)", Conexion)
+                    Sql_Cmd.Parameters.AddWithValue("@name", NamePersona.HoldName.Text)
+                    Sql_Cmd.ExecuteNonQuery()
 
 
                 Catch ex As Exception
@@ -313,6 +319,7 @@ Public Class DiaHoldOnSplit
 
         Conexion.Close()
         Conexion.Dispose()
+        Principal.ACTUALHOLDON = holdActual
 
     End Sub
 

@@ -43,7 +43,7 @@ Public Class DiaOrders
         If Personas.SelectedValue Is Nothing Then Exit Sub
         Dim persona As Double = Convert.ToDouble(Personas.SelectedValue)
         DatabaseSql.CrearOrdenPedido(persona, Format(Now.AddDays(1), "dd/MM/yyyy HH:mm"), "", 0, 0)
-        Dim orden As String = DatabaseSql.ExecuteFunctionString("SELECT IFNULL(MAX(order_id), 0) FROM pos_orders WHERE person_id = " & persona)
+        Dim orden As String = DatabaseSql.Getpidordenfuturo(persona)
         AbrirOrden(persona, orden)
     End Sub
 

@@ -32,6 +32,8 @@ Partial Class PrFormSell
     Private WithEvents ButtonX24 As DevComponents.DotNetBar.ButtonX
     Private WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
     Friend WithEvents Button3 As Button
+    Friend WithEvents ButtonX5 As Button
+    Friend WithEvents Button15 As Button
     Friend WithEvents TabControl3 As TabControl
     Friend WithEvents TabPage1 As TabPage
     Friend WithEvents TabPage2 As TabPage

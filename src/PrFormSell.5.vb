@@ -344,7 +344,7 @@ Partial Public Class PrFormSell
     Private Sub TabControl2_SelectedTabChanged(sender As Object, e As DevComponents.DotNetBar.TabStripTabChangedEventArgs)
         Principal.ContadorArregloDescuentos = 0
     End Sub
-    Private Sub ButtonX5_Click_1(sender As Object, e As EventArgs)
+    Private Sub ButtonX5_Click_1(sender As Object, e As EventArgs) Handles ButtonX5.Click
         Dim a As New DiaFindPersonas
         a.ShowDialog()
     End Sub
@@ -430,7 +430,7 @@ Partial Public Class PrFormSell
         a.ShowDialog()
         a.Dispose()
         EcomNewOrderTimer.Enabled = True
-        Timer_BlockScreen.Enabled = True
+        Timer_BlockScreen.Enabled = Principal.AutoBlockScreen
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
@@ -700,7 +700,7 @@ Partial Public Class PrFormSell
         ShowCurrentTransacionLabel()
     End Sub
 
-    Private Sub Button15_Click(sender As Object, e As EventArgs)
+    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
 
         Dim x As New DiaPendingTempBills()
 

@@ -69,6 +69,8 @@ Partial Class PrFormSell
         Me.Button10 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
+        Me.ButtonX5 = New System.Windows.Forms.Button()
+        Me.Button15 = New System.Windows.Forms.Button()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.Button14 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
@@ -620,6 +622,8 @@ Partial Class PrFormSell
         Me.TabPage1.Controls.Add(Me.Button10)
         Me.TabPage1.Controls.Add(Me.Button6)
         Me.TabPage1.Controls.Add(Me.Button3)
+        Me.TabPage1.Controls.Add(Me.ButtonX5)
+        Me.TabPage1.Controls.Add(Me.Button15)
         Me.TabPage1.Location = New System.Drawing.Point(4, 44)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Size = New System.Drawing.Size(866, 788)
@@ -921,6 +925,46 @@ Partial Class PrFormSell
         Me.Button3.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.Button3.UseVisualStyleBackColor = False
         Me.Button3.UseWaitCursor = True
+        '
+        'ButtonX5
+        '
+        Me.ButtonX5.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.ButtonX5.BackColor = System.Drawing.Color.Transparent
+        Me.ButtonX5.FlatAppearance.BorderSize = 0
+        Me.ButtonX5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.ButtonX5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ButtonX5.ForeColor = System.Drawing.Color.White
+        Me.ButtonX5.Image = My.Resources.Resources.contacts
+        Me.ButtonX5.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.ButtonX5.Location = New System.Drawing.Point(9, 553)
+        Me.ButtonX5.Margin = New System.Windows.Forms.Padding(2)
+        Me.ButtonX5.Name = "ButtonX5"
+        Me.ButtonX5.Size = New System.Drawing.Size(120, 120)
+        Me.ButtonX5.TabIndex = 229
+        Me.ButtonX5.Text = "Clients"
+        Me.ButtonX5.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.ButtonX5.UseVisualStyleBackColor = False
+        Me.ButtonX5.UseWaitCursor = True
+        '
+        'Button15
+        '
+        Me.Button15.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.Button15.BackColor = System.Drawing.Color.Transparent
+        Me.Button15.FlatAppearance.BorderSize = 0
+        Me.Button15.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button15.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button15.ForeColor = System.Drawing.Color.White
+        Me.Button15.Image = My.Resources.Resources.invoices
+        Me.Button15.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Button15.Location = New System.Drawing.Point(350, 553)
+        Me.Button15.Margin = New System.Windows.Forms.Padding(2)
+        Me.Button15.Name = "Button15"
+        Me.Button15.Size = New System.Drawing.Size(120, 120)
+        Me.Button15.TabIndex = 230
+        Me.Button15.Text = "Factures temporaires"
+        Me.Button15.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.Button15.UseVisualStyleBackColor = False
+        Me.Button15.UseWaitCursor = True
         '
         'TabPage2
         '
