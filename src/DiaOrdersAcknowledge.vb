@@ -84,6 +84,18 @@ Public Class DiaOrdersAcknowledge
         Acknowledge()
     End Sub
 
+    ''' <summary>
+    ''' A double click on an order's text opens its details: the orders are listed in turn, each
+    ''' closed by its line of "=".
+    ''' </summary>
+    Private Sub RichTextBox1_DoubleClick(sender As Object, e As EventArgs) Handles RichTextBox1.DoubleClick
+        Dim indice As Integer = UBound(Split(RichTextBox1.Text.Substring(0, RichTextBox1.SelectionStart), LPAD2("=", 36, "=")))
+        If indice >= NORRELIX_OrdersList.Count Then Exit Sub
+        Dim detalle As New DiaOrderDetails With {.Order = NORRELIX_OrdersList(indice)}
+        detalle.ShowDialog()
+        detalle.Dispose()
+    End Sub
+
     Private Sub PanelEx1_Click(sender As Object, e As EventArgs) Handles PanelEx1.Click
 
     End Sub

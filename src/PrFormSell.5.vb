@@ -441,7 +441,7 @@ Partial Public Class PrFormSell
         a.ShowDialog()
         a.Dispose()
         EcomNewOrderTimer.Enabled = True
-        Timer_BlockScreen.Enabled = True
+        Timer_BlockScreen.Enabled = Principal.AutoBlockScreen
     End Sub
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click

@@ -49,6 +49,7 @@ Partial Public Class PrFormSell
     Private Sub NoBatchestosentRevenueLabel_Click(sender As Object, e As EventArgs) Handles NoBatchestosentRevenueLabel.Click
         Dim FRM = New DiaPendingRevenue
         FRM.ShowDialog()
+        ShowStatusRevenue()
     End Sub
 
 
