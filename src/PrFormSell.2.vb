@@ -118,7 +118,7 @@ Partial Public Class PrFormSell
     Private Sub Load_Parameters()
 
         Timer_BlockScreen.Enabled = Principal.AutoBlockScreen
-        Timer_BlockScreen.Interval = Principal.AutoBlockScreenInterval
+        Timer_BlockScreen.Interval = Principal.AutoBlockScreenInterval * 60000
     End Sub
     Private Sub CargarImagenes()
         TabControl1.TabPages.Clear()
