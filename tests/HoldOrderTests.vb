@@ -250,7 +250,7 @@ Public Class HoldOrderTests
                                                     Ui.Expect("DiaCreatePersonas", Sub(c)
                                                                                        Ui.Find(Of Control)(c, "LName").Text = "Sophie"
                                                                                        Ui.Find(Of Control)(c, "FamilyName").Text = "Roy"
-                                                                                       Ui.Find(Of Control)(c, "PHONE").Text = "(450) 555-0177"
+                                                                                       Ui.Find(Of Control)(c, "PHONE").Text = "(819) 555-0177"
                                                                                        Ui.Click(c, "OK_Button")
                                                                                    End Sub)
                                                     Ui.Click(f, "ButtonX3")
@@ -262,7 +262,7 @@ Public Class HoldOrderTests
 
                    ' Opened again, the list comes from the back office.
                    Ui.Expect("DiaFindPersonas", Sub(f)
-                                                    Ui.Find(Of Control)(f, "PHONE").Text = "450 555"
+                                                    Ui.Find(Of Control)(f, "PHONE").Text = "819 555"
                                                     Ui.Click(f, "ButtonX4")
                                                     Dim lista = Ui.Find(Of DataGridView)(f, "DataGrid_Personas")
                                                     Assert.Equal(1, lista.Rows.Count)

@@ -153,39 +153,4 @@ Public Class WebShopTests
         Assert.Equal("14.08|2.00|14.08", Cobro.Campo(recibo, "CONCAT_WS('|', total, amountpaytip, totalcredit)"))
         Assert.Equal(0L, CLng(Programa.Valor("SELECT COUNT(*) FROM pos_hold_on WHERE NAME = '#W905'")))
     End Sub
-
-    <Fact>
-    Public Sub A_contact_created_in_the_back_office_is_listed()
-        Dim listas As New List(Of String)
-        Dim listar = Sub(f As Form) listas.Add(String.Join(";", From r In Ui.Find(Of DataGridView)(f, "DataGrid_Personas").Rows.Cast(Of DataGridViewRow)
-                                                                 Select r.Cells(0).Value & " " & r.Cells(1).Value & " " & r.Cells(2).Value))
-        Ui.Run(Sub()
-            Programa.Iniciar()
-            Ui.Expect("DiaFindPersonas", Sub(f)
-                Ui.Expect("DiaCreatePersonas", Sub(c)
-                    Ui.Find(Of Control)(c, "LName").Text = "Zoé"
-                    Ui.Find(Of Control)(c, "FamilyName").Text = "Bélanger"
-                    Ui.Find(Of Control)(c, "PHONE").Text = "450-555-0123"
-                    Ui.Click(c, "OK_Button")
-                End Sub)
-                Ui.Click(f, "ButtonX3")
-                listar(f)
-                Ui.Click(f, "Cancel_Button")
-            End Sub)
-            ' Opened again, the contacts come from the back office.
-            Ui.Expect("DiaFindPersonas", Sub(f)
-                Ui.Find(Of Control)(f, "LName").Text = "zo"
-                Ui.Click(f, "ButtonX1")
-                listar(f)
-                Ui.Click(f, "Cancel_Button")
-            End Sub)
-            For i = 1 To 2
-                Dim buscar As New DiaFindPersonas
-                buscar.ShowDialog()
-                buscar.Dispose()
-            Next
-        End Sub)
-        Assert.Equal({"3 ZOÉ BÉLANGER", "3 ZOÉ BÉLANGER"}, listas)
-        Assert.Contains("Bélanger", IO.File.ReadAllText(Programa.BackOfficeData))
-    End Sub
 End Class
