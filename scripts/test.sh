@@ -5,6 +5,8 @@ set -uo pipefail
 ROOT="$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)"
 source "$ROOT/scripts/env.sh"
 bash "$ROOT/scripts/db.sh" load >/dev/null || { echo "database load failed"; echo "0 passed, 1 failed"; exit 1; }
+# The tests start their own back-office stand-in with a fresh copy of its data file.
+pkill -f "BackOffice.exe ${NORROLIO_BO_PORT:-8077} " || true
 dotnet build "$ROOT/tests/Norrolio.Tests.vbproj" -nologo -v q 2>&1 | grep -E "error|Build succeeded" | sort -u
 dotnet build "$ROOT/stubs/BackOffice/BackOffice.vbproj" -nologo -v q 2>&1 | grep -E " error " | sort -u
 RUNNER="$(ls -d "$HOME"/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)"
