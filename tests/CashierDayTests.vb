@@ -38,27 +38,6 @@ Public Class CashierDayTests
         Ui.Click(f, "ButtonX4")
     End Sub
 
-    ''' <summary>
-    ''' Whether a receipt printed since desde holds all the texts (the printer queue is shared, so
-    ''' every new page is read, not only the newest).
-    ''' </summary>
-    Private Shared Function Impreso(desde As DateTime, ParamArray textos() As String) As Boolean
-        Dim carpeta As String = If(Environment.GetEnvironmentVariable("NORROLIO_PDF_DIR"), IO.Path.Combine(Programa.RunDir, "pdf"))
-        Dim leidos As New HashSet(Of String)
-        For i = 1 To 40
-            For Each archivo In IO.Directory.GetFiles(carpeta, "*.pdf").Select(Function(a) New IO.FileInfo(a)).Where(Function(a) a.LastWriteTime >= desde AndAlso a.Length > 0 AndAlso Not leidos.Contains(a.FullName))
-                Threading.Thread.Sleep(300)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & archivo.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim pagina = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                If pagina.Trim() <> "" Then leidos.Add(archivo.FullName)
-                If textos.All(Function(t) pagina.Contains(t)) Then Return True
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return False
-    End Function
-
     Private Shared Sub CeldaClick(grid As DataGridView, fila As Integer)
         grid.CurrentCell = grid(1, fila)
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, fila)})
@@ -168,7 +147,7 @@ Public Class CashierDayTests
         Assert.Equal("20.00|1|Coffre;-5.00|1|Coffre", Programa.Valor("SELECT GROUP_CONCAT(CONCAT_WS('|', amount, subcategory_id, description) ORDER BY id SEPARATOR ';') FROM pos_withdrawals WHERE id > @p0", antes))
         Assert.Contains("RETRAIT", slip)
         Assert.Contains("20.00", slip)
-        Assert.True(Impreso(desde, "RETRAIT / WITHDRAWAL", "DESCRIPTION: Coffre", "20.00"))
+        Assert.NotEqual("", Cobro.Impreso(desde, "RETRAIT / WITHDRAWAL", "DESCRIPTION: Coffre", "20.00"))
         Assert.Contains("DÉPÔT", CStr(Programa.Valor("SELECT line1 FROM pos_withdrawals WHERE id > @p0 AND amount < 0", antes)))
     End Sub
 
@@ -237,8 +216,8 @@ Public Class CashierDayTests
         Next
         Assert.Equal("DUP", Cobro.Campo(recibo + 1, "modImpr"))
         Assert.Equal("RPR", Cobro.Campo(recibo + 2, "modImpr"))
-        Assert.True(Impreso(desde, "*** COPIE DU COMMERÇANT ***", "COPIE DE LA FACTURE " & recibo))
-        Assert.True(Impreso(desde, "*** REPRODUCTION ***", "COPIE DE LA FACTURE " & recibo))
+        Assert.NotEqual("", Cobro.Impreso(desde, "*** COPIE DU COMMERÇANT ***", "COPIE DE LA FACTURE " & recibo))
+        Assert.NotEqual("", Cobro.Impreso(desde, "*** REPRODUCTION ***", "COPIE DE LA FACTURE " & recibo))
     End Sub
 
     <Fact>
@@ -266,7 +245,7 @@ Public Class CashierDayTests
         Assert.Equal(-CDec(Cobro.Campo(recibo, "totalcredit")), CDec(Cobro.Campo(nota, "totalcredit")))
         Assert.Equal("Yes|Yes", Cobro.Campo(nota, "CONCAT(SentToRevenueQuebec, '|', printed)"))
         Assert.True(CLng(Programa.Valor("SELECT COUNT(*) FROM norrelix_journal WHERE bills_id = @p0", nota)) > 0)
-        Assert.True(Impreso(desde, "REMBOURSEMENT / REFUND", "REF. RECEIPT " & recibo & " ", "-4.88"))
+        Assert.NotEqual("", Cobro.Impreso(desde, "REMBOURSEMENT / REFUND", "REF. RECEIPT " & recibo & " ", "-4.88"))
     End Sub
 
     <Fact>
@@ -301,7 +280,7 @@ Public Class CashierDayTests
         Assert.Equal("", Cobro.Campo(recibo, "status"))
         Assert.Equal("Yes|Yes", Cobro.Campo(nota, "CONCAT(SentToRevenueQuebec, '|', printed)"))
         Assert.True(CLng(Programa.Valor("SELECT COUNT(*) FROM norrelix_journal WHERE bills_id = @p0", nota)) > 0)
-        Assert.True(Impreso(desde, "PARTIAL REFUND", "REF. RECEIPT " & recibo & " ", "-2.30"))
+        Assert.NotEqual("", Cobro.Impreso(desde, "PARTIAL REFUND", "REF. RECEIPT " & recibo & " ", "-2.30"))
     End Sub
 
     <Fact>

@@ -39,21 +39,6 @@ Public Class HoldOrderTests
         Return String.Join("|", v.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " x" & r.Cells(2).Value & " @" & CDbl(r.Cells(5).Value).ToString(Globalization.CultureInfo.InvariantCulture)))
     End Function
 
-    ''' <summary>The text of a page printed since desde that holds marca (the printer's folder is shared).</summary>
-    Private Shared Function PaginaImpresa(desde As DateTime, marca As String) As String
-        Dim carpeta As String = If(Environment.GetEnvironmentVariable("NORROLIO_PDF_DIR"), IO.Path.Combine(Programa.RunDir, "pdf"))
-        For i = 1 To 40
-            For Each archivo In IO.Directory.GetFiles(carpeta, "*.pdf").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & archivo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim texto = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                If texto.Contains(marca) Then Return texto
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     Private Shared Function Retenidas(nombre As String) As Long
         Return CLng(Programa.Valor("SELECT COUNT(*) FROM pos_hold_on WHERE NAME = @p0", nombre))
     End Function
@@ -83,7 +68,7 @@ Public Class HoldOrderTests
                    EnLista("TABLE 1", Sub(f)
                                           Assert.Contains("Combo déjeuner", Ui.Find(Of Control)(f, "IMPRI").Text)
                                           Ui.Click(f, "ButtonX4")
-                                          impreso = PaginaImpresa(desde, "TABLE 1")
+                                          impreso = Cobro.Impreso(desde, "TABLE 1")
                                           Ui.Click(f, "ButtonX2")
                                       End Sub)
                    Venta.Boton(v, "ButtonHoldOn")

@@ -82,6 +82,24 @@ Public Module Cobro
         Return Programa.Valor("SELECT " & columna & " FROM pos_purchases WHERE idcashier = 1 AND idpurchase = @p0", idpurchase)
     End Function
 
+    ''' <summary>
+    ''' The text of a page printed since desde that holds all the marks, or "" (the printer's folder
+    ''' may be shared, so every new page is read).
+    ''' </summary>
+    Public Function Impreso(desde As DateTime, ParamArray marcas() As String) As String
+        Dim carpeta As String = If(Environment.GetEnvironmentVariable("NORROLIO_PDF_DIR"), IO.Path.Combine(Programa.RunDir, "pdf"))
+        For i = 1 To 40
+            For Each archivo In IO.Directory.GetFiles(carpeta, "*.pdf").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & archivo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If marcas.All(Function(m) texto.Contains(m)) Then Return texto
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
     ''' <summary>The text of the newest printed receipt (a CUPS-PDF file) after the given time.</summary>
     Public Function UltimoPdf(desde As DateTime) As String
         Dim carpeta As String = If(Environment.GetEnvironmentVariable("NORROLIO_PDF_DIR"), IO.Path.Combine(Programa.RunDir, "pdf"))
