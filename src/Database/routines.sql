@@ -1289,15 +1289,15 @@ BEGIN
   END IF;
 END$$
 
--- Opening count of the drawer (process 'O').
-DROP PROCEDURE IF EXISTS APP_CALCULATOR_OpenCalculator$$
-CREATE PROCEDURE APP_CALCULATOR_OpenCalculator(IN p_idcashier INT, IN p_pid INT,
+-- Saves one count of the drawer (process p_process) for the till and period, replacing an earlier one.
+DROP PROCEDURE IF EXISTS norrolio_save_calculator$$
+CREATE PROCEDURE norrolio_save_calculator(IN p_process CHAR(1), IN p_idcashier INT, IN p_pid INT,
   IN p_total100 INT, IN p_total050 INT, IN p_total020 INT, IN p_total010 INT, IN p_total005 INT, IN p_total002 INT,
   IN p_total001 INT, IN p_total0025 INT, IN p_total0010 INT, IN p_total0005 INT, IN p_total0001 INT)
 BEGIN
   INSERT INTO pos_calculator (idcashier, id, process, total100, total050, total020, total010, total005, total002,
                               total001, total0025, total0010, total0005, total0001)
-  VALUES (p_idcashier, p_pid, 'O', IFNULL(p_total100, 0), IFNULL(p_total050, 0), IFNULL(p_total020, 0),
+  VALUES (p_idcashier, p_pid, p_process, IFNULL(p_total100, 0), IFNULL(p_total050, 0), IFNULL(p_total020, 0),
           IFNULL(p_total010, 0), IFNULL(p_total005, 0), IFNULL(p_total002, 0), IFNULL(p_total001, 0),
           IFNULL(p_total0025, 0), IFNULL(p_total0010, 0), IFNULL(p_total0005, 0), IFNULL(p_total0001, 0))
   ON DUPLICATE KEY UPDATE total100 = VALUES(total100), total050 = VALUES(total050), total020 = VALUES(total020),
@@ -1306,21 +1306,24 @@ BEGIN
                           total0005 = VALUES(total0005), total0001 = VALUES(total0001);
 END$$
 
+-- Opening count of the drawer (process 'O').
+DROP PROCEDURE IF EXISTS APP_CALCULATOR_OpenCalculator$$
+CREATE PROCEDURE APP_CALCULATOR_OpenCalculator(IN p_idcashier INT, IN p_pid INT,
+  IN p_total100 INT, IN p_total050 INT, IN p_total020 INT, IN p_total010 INT, IN p_total005 INT, IN p_total002 INT,
+  IN p_total001 INT, IN p_total0025 INT, IN p_total0010 INT, IN p_total0005 INT, IN p_total0001 INT)
+BEGIN
+  CALL norrolio_save_calculator('O', p_idcashier, p_pid, p_total100, p_total050, p_total020, p_total010, p_total005,
+                                p_total002, p_total001, p_total0025, p_total0010, p_total0005, p_total0001);
+END$$
+
 -- Current count of the drawer (process 'P').
 DROP PROCEDURE IF EXISTS APP_CALCULATOR_UpdateCalculator$$
 CREATE PROCEDURE APP_CALCULATOR_UpdateCalculator(IN p_idcashier INT, IN p_pid INT,
   IN p_total100 INT, IN p_total050 INT, IN p_total020 INT, IN p_total010 INT, IN p_total005 INT, IN p_total002 INT,
   IN p_total001 INT, IN p_total0025 INT, IN p_total0010 INT, IN p_total0005 INT, IN p_total0001 INT)
 BEGIN
-  INSERT INTO pos_calculator (idcashier, id, process, total100, total050, total020, total010, total005, total002,
-                              total001, total0025, total0010, total0005, total0001)
-  VALUES (p_idcashier, p_pid, 'P', IFNULL(p_total100, 0), IFNULL(p_total050, 0), IFNULL(p_total020, 0),
-          IFNULL(p_total010, 0), IFNULL(p_total005, 0), IFNULL(p_total002, 0), IFNULL(p_total001, 0),
-          IFNULL(p_total0025, 0), IFNULL(p_total0010, 0), IFNULL(p_total0005, 0), IFNULL(p_total0001, 0))
-  ON DUPLICATE KEY UPDATE total100 = VALUES(total100), total050 = VALUES(total050), total020 = VALUES(total020),
-                          total010 = VALUES(total010), total005 = VALUES(total005), total002 = VALUES(total002),
-                          total001 = VALUES(total001), total0025 = VALUES(total0025), total0010 = VALUES(total0010),
-                          total0005 = VALUES(total0005), total0001 = VALUES(total0001);
+  CALL norrolio_save_calculator('P', p_idcashier, p_pid, p_total100, p_total050, p_total020, p_total010, p_total005,
+                                p_total002, p_total001, p_total0025, p_total0010, p_total0005, p_total0001);
 END$$
 
 -- Snapshot of the current count ('P') in pos_calculator_cuts, with its total and the difference to the cash the
