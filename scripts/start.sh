@@ -14,5 +14,5 @@ if ! curl -s -o /dev/null "http://127.0.0.1:${NORROLIO_BO_PORT:-8077}/photos/x";
   mono "$ROOT/stubs/BackOffice/bin/Debug/net48/BackOffice.exe" "${NORROLIO_BO_PORT:-8077}" "$DATA/data.json" "$DATA/photos" >"$NORROLIO_RUN_DIR/backoffice.log" 2>&1 &
   sleep 2
 fi
-echo "back office data file: $DATA/data.json; printed receipts: $NORROLIO_RUN_DIR/pdf"
+echo "back office data file: $DATA/data.json; printed receipts: $NORROLIO_PDF_DIR"
 cd "$ROOT/src/bin/Debug/net48" && exec mono Norrolio.exe

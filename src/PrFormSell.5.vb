@@ -375,6 +375,7 @@ Partial Public Class PrFormSell
         End If
 
         Dim NORRELIX_EcomOrders = NORRELIX_CMS.CheckNewEcomOrders(sound_allow)
+        ButtonHoldOn.Enabled = PersonasHoldOnAmount(IdCashier) > 0
         Dim thereisneworders As Boolean = False
 
         ' This starts as Nothing, and & treats Nothing as an empty string, so the first order name
@@ -440,6 +441,8 @@ Partial Public Class PrFormSell
         Dim a As New DiaOrdersAcknowledge
         a.ShowDialog()
         a.Dispose()
+        ' Acknowledged orders are now holds.
+        ButtonHoldOn.Enabled = PersonasHoldOnAmount(IdCashier) > 0
         EcomNewOrderTimer.Enabled = True
         Timer_BlockScreen.Enabled = Principal.AutoBlockScreen
     End Sub

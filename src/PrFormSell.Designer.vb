@@ -928,7 +928,7 @@ Partial Class PrFormSell
         '
         'ButtonX5
         '
-        Me.ButtonX5.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.ButtonX5.Anchor = System.Windows.Forms.AnchorStyles.Left
         Me.ButtonX5.BackColor = System.Drawing.Color.Transparent
         Me.ButtonX5.FlatAppearance.BorderSize = 0
         Me.ButtonX5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -948,7 +948,7 @@ Partial Class PrFormSell
         '
         'Button15
         '
-        Me.Button15.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.Button15.Anchor = System.Windows.Forms.AnchorStyles.Left
         Me.Button15.BackColor = System.Drawing.Color.Transparent
         Me.Button15.FlatAppearance.BorderSize = 0
         Me.Button15.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -956,7 +956,7 @@ Partial Class PrFormSell
         Me.Button15.ForeColor = System.Drawing.Color.White
         Me.Button15.Image = My.Resources.Resources.invoices
         Me.Button15.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.Button15.Location = New System.Drawing.Point(350, 553)
+        Me.Button15.Location = New System.Drawing.Point(190, 553)
         Me.Button15.Margin = New System.Windows.Forms.Padding(2)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(120, 120)

@@ -144,4 +144,43 @@ Public Class SellScreenTests
                    Assert.Equal(Color.Black, v.BackColor)
                End Sub)
     End Sub
+
+    ''' <summary>The control lies whole on the screen, cut by none of its containers.</summary>
+    Private Shared Sub Entero(c As Control)
+        Dim r As Rectangle = c.Parent.RectangleToScreen(c.Bounds)
+        Dim p As Control = c.Parent
+        While p IsNot Nothing
+            Assert.True(p.RectangleToScreen(p.ClientRectangle).Contains(r), c.Name & " " & r.ToString() & " cut by " & p.Name)
+            p = p.Parent
+        End While
+        Assert.True(Screen.PrimaryScreen.Bounds.Contains(r), c.Name & " " & r.ToString() & " off the screen")
+    End Sub
+
+    <Fact>
+    Public Sub The_sell_screen_and_its_dialogs_show_their_buttons_whole()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Dim panel As Object = v.Controls.Find("ExpandablePanel1", True).First()
+                   panel.Expanded = True
+                   v.TabControl3.SelectedTab = v.TabPage1
+                   Dim botones = v.Controls.Find("ButtonSalir", True).Concat(v.Controls.Find("ButtonMenos1", True)).Concat(v.TabPage1.Controls.OfType(Of Button)().Where(Function(b) b.Visible))
+                   For Each b In botones
+                       Entero(b)
+                   Next
+                   Assert.Equal(v.TabPage1.Controls("Button11").Top, v.ButtonX5.Top)
+                   panel.Expanded = False
+                   Ui.Expect("DiaCombos", Sub(f)
+                                              Entero(Ui.Find(Of Control)(f, "ButtonX1"))
+                                              Entero(Ui.Find(Of Control)(f, "ButtonX2"))
+                                              Ui.Click(f, "ButtonX1")
+                                          End Sub)
+                   Venta.Tocar(v, 3)
+                   Ui.Expect("DiaTotals", Sub(f)
+                                              Entero(Ui.Find(Of Control)(f, "ButtonX2"))
+                                              Ui.Click(f, "ButtonX2")
+                                          End Sub)
+                   Venta.Boton(v, "Button9")
+                   Venta.Limpiar(v)
+               End Sub)
+    End Sub
 End Class

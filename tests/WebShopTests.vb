@@ -43,6 +43,15 @@ Public Class WebShopTests
         Return Ui.Find(Of Control)(f, "Panel2").Controls.OfType(Of Microsoft.Web.WebView2.WinForms.WebView2)().Single().Source.ToString()
     End Function
 
+    ''' <summary>Opens the sell screen with no holds left, so its hold button is disabled.</summary>
+    Private Function AbrirSinHolds() As PrFormSell
+        Programa.Ejecutar("DELETE FROM pos_hold_on_det")
+        Programa.Ejecutar("DELETE FROM pos_hold_on")
+        Dim v = Venta.Abrir()
+        Assert.False(v.ButtonHoldOn.Enabled)
+        Return v
+    End Function
+
     Private Sub Invocar(c As Object, metodo As String, args As EventArgs)
         c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
     End Sub
@@ -78,18 +87,21 @@ Public Class WebShopTests
     <Fact>
     Public Sub The_new_order_timer_opens_the_acknowledge_dialog_only_when_orders_wait()
         Dim aviso As String = Nothing
+        Dim retenible As Boolean
         Ui.Run(Sub()
-            Dim v = Venta.Abrir()
+            Dim v = AbrirSinHolds()
             NuevoPedido(902)
             Ui.Expect("DiaOrdersAcknowledge", Sub(f) Reconocer(f))
             Invocar(v.EcomNewOrderTimer, "OnTick", EventArgs.Empty)
             aviso = v.RichTextBox1.Text
+            retenible = v.ButtonHoldOn.Enabled
             ' Nothing new: no dialog, and the list of waiting orders empties.
             Invocar(v.EcomNewOrderTimer, "OnTick", EventArgs.Empty)
             Assert.Equal("", v.RichTextBox1.Text)
             v.TimerSoundREpetition.Enabled = False
         End Sub)
         Assert.Contains("#W902", aviso)
+        Assert.True(retenible)
         Assert.Equal("acknowledged", EstadoEnServidor(902))
     End Sub
 
@@ -125,13 +137,15 @@ Public Class WebShopTests
     End Sub
 
     <Fact>
-    Public Sub A_web_order_resumed_from_the_holds_is_paid_with_its_tip()
+    Public Sub An_acknowledged_web_order_is_resumed_at_once_from_the_holds_and_paid_with_its_tip()
         Dim recibo, filas As Integer
+        Dim retenible As Boolean
         Ui.Run(Sub()
-            Dim v = Venta.Abrir()
+            Dim v = AbrirSinHolds()
             NuevoPedido(905)
             Ui.Expect("DiaOrdersAcknowledge", Sub(f) Reconocer(f))
             Venta.Boton(v, "Button6")
+            retenible = v.ButtonHoldOn.Enabled
             Ui.Expect("DiaHoldOn", Sub(f)
                 Dim grilla = Ui.Find(Of DataGridView)(f, "DataGridView1")
                 Dim fila = grilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "#W905")
@@ -149,6 +163,7 @@ Public Class WebShopTests
             Venta.Boton(v, "ButtonVender")
             recibo = Cobro.UltimaVenta()
         End Sub)
+        Assert.True(retenible)
         Assert.Equal(3, filas)
         Assert.Equal("14.08|2.00|14.08", Cobro.Campo(recibo, "CONCAT_WS('|', total, amountpaytip, totalcredit)"))
         Assert.Equal(0L, CLng(Programa.Valor("SELECT COUNT(*) FROM pos_hold_on WHERE NAME = '#W905'")))
