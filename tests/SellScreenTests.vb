@@ -163,18 +163,19 @@ Public Class SellScreenTests
                    Dim panel As Object = v.Controls.Find("ExpandablePanel1", True).First()
                    panel.Expanded = True
                    v.TabControl3.SelectedTab = v.TabPage1
-                   Dim botones = v.Controls.Find("ButtonSalir", True).Concat(v.Controls.Find("ButtonMenos1", True)).Concat(v.TabPage1.Controls.OfType(Of Button)().Where(Function(b) b.Visible))
-                   For Each b In botones
+                   Dim operaciones = v.TabPage1.Controls.OfType(Of Button)().Where(Function(b) b.Visible).ToList()
+                   For Each b In v.Controls.Find("ButtonSalir", True).Concat(v.Controls.Find("ButtonMenos1", True)).Concat(operaciones)
                        Entero(b)
                    Next
-                   Assert.Equal(v.TabPage1.Controls("Button11").Top, v.ButtonX5.Top)
+                   ' Each button of the Operations page has a slot of its own.
+                   Assert.Empty(From a In operaciones, b In operaciones Where a IsNot b AndAlso a.Bounds.IntersectsWith(b.Bounds) Select a.Name & "/" & b.Name)
                    panel.Expanded = False
                    Ui.Expect("DiaCombos", Sub(f)
                                               Entero(Ui.Find(Of Control)(f, "ButtonX1"))
                                               Entero(Ui.Find(Of Control)(f, "ButtonX2"))
                                               Ui.Click(f, "ButtonX1")
                                           End Sub)
-                   Venta.Tocar(v, 3)
+                   Venta.Tocar(v, 6)
                    Ui.Expect("DiaTotals", Sub(f)
                                               Entero(Ui.Find(Of Control)(f, "ButtonX2"))
                                               Ui.Click(f, "ButtonX2")
