@@ -327,9 +327,10 @@ Partial Public Class Principal
         End If
         If CheckExpired(userId) Then
             Dim change As New DiaPasswordChange
+            change.UserName = userId
             Dim result = change.ShowDialog()
             change.Dispose()
-            If result <> DialogResult.OK Then Return False
+            If result <> DialogResult.OK OrElse Not ChangePassword(userId, change.NewPassword) Then Return False
         End If
         Return GetUserInfoFromDB(userId)
     End Function

@@ -783,12 +783,13 @@ Module DatabaseSql
 
     End Function
     ''' <summary>
-    ''' Checks a password against the back office with an HTTP POST. It returns True only for a
+    ''' Checks a password against the back office with an HTTP POST (with api change_password.php,
+    ''' stores it as the user's new one). It returns True only for a
     ''' matching reply. Network errors and error statuses show a message and return False, and any
     ''' other reply returns False without a message.
     ''' </summary>
-    Function ValidatePasswordViaAPI(userId As Integer, inputPassword As String) As Boolean
-        Dim apiUrl As String = Principal.BackOfficeURL & "/apps/system/api/validate_password.php"
+    Function ValidatePasswordViaAPI(userId As Integer, inputPassword As String, Optional api As String = "validate_password.php") As Boolean
+        Dim apiUrl As String = Principal.BackOfficeURL & "/apps/system/api/" & api
 
         ' The password is percent-encoded for the form body, and a null password is sent as empty.
         ' userId is a number and needs no encoding.
@@ -992,6 +993,18 @@ Module DatabaseSql
         ' Only the exact text "Yes" counts as expired. A missing user, a missing attribute or a
         ' failed query all give False.
         Return _RESULTADO = "Yes"
+    End Function
+
+    ''' <summary>
+    ''' Stores the user's new password in the back office, where the login check reads it, and
+    ''' clears the user's expiry flag. False when the back office does not take it.
+    ''' </summary>
+    Public Function ChangePassword(ByVal PuserName As String, ByVal PPassword As String) As Boolean
+        If Not ValidatePasswordViaAPI(CInt(PuserName), PPassword, "change_password.php") Then Return False
+        Dim cmd As New MySqlCommand("UPDATE system_users SET attributes = JSON_SET(attributes, '$.password_expired', 'No') WHERE id = @userid", New MySqlConnection(Principal.Coneccion))
+        cmd.Parameters.AddWithValue("@userid", PuserName)
+        ExecuteProcedureCmd(cmd)
+        Return True
     End Function
     Function obtenetIndicesFotosTrabajadores() As Double
         Dim _RESULTADO As Double

@@ -22,7 +22,9 @@ Public Class DiaBackOffice
     End Sub
 
     Private Sub ButtonPassword_Click(sender As Object, e As EventArgs) Handles ButtonPassword.Click
-        Abrir(New DiaPasswordChange)
+        Dim change As New DiaPasswordChange With {.UserName = Principal.CurrentUser.full_name}
+        Abrir(change)
+        If change.DialogResult = DialogResult.OK Then ChangePassword(Principal.CurrentUser.id, change.NewPassword)
     End Sub
 
     Private Sub ButtonBreak_Click(sender As Object, e As EventArgs) Handles ButtonBreak.Click

@@ -75,4 +75,19 @@ Public Class LockAdminTests
                    Assert.Equal(Programa.Conexion, Programa.P.Coneccion)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub The_admin_password_button_changes_the_current_user_password()
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Assert.True(Programa.P.CheckUser("4", "4444"))
+                   Ui.Expect("DiaBackOffice", Sub(f)
+                                                  Programa.NuevoPassword("Paul Côté", "5678")
+                                                  Ui.Click(f, "ButtonPassword")
+                                                  Ui.Click(f, "Cancel_Button")
+                                              End Sub)
+                   Venta.Boton(v, "Button5")
+                   Programa.PasswordCambiado("4", "5678", "4444")
+               End Sub)
+    End Sub
 End Class

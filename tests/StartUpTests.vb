@@ -72,4 +72,14 @@ Public Class StartUpTests
                    Assert.False(Programa.P.CheckUser("2", "abcd"))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub An_expired_password_changed_at_login_replaces_the_old_one()
+        Ui.Run(Sub()
+                   Programa.Iniciar()
+                   Programa.NuevoPassword("3", "43")
+                   Assert.True(Programa.P.CheckUser("3", "3333"))
+                   Programa.PasswordCambiado("3", "43", "3333")
+               End Sub)
+    End Sub
 End Class

@@ -53,7 +53,8 @@ INSERT INTO norrelix_certificates (serial_number, cash_registers_id, kind, key_p
   ('0000000000000000000000000000000A', 1, 'NORRELIX', 'norrolio-1', 'Norrolio till 1', 'CN=Café Norrolio', 'CN=WEB-SRM stand-in CA', NOW(), NOW() + INTERVAL 2 YEAR),
   ('0000000000000000000000000000000B', 1, 'WEBSRM', 'norrolio-1', 'WEB-SRM till 1', 'CN=Café Norrolio', 'CN=WEB-SRM stand-in CA', NOW(), NOW() + INTERVAL 2 YEAR);
 
--- Users: the login id is system_users.id; passwords are checked by the back office (1/1234, 2/abcd).
+-- Users: the login id is system_users.id; passwords are checked by the back office (1/1234, 2/abcd;
+-- 3/3333 and 4/4444 for the password-change tests).
 INSERT INTO norrelix_users (id, attributes) VALUES
   (1, JSON_OBJECT('username', 'Marie Tremblay', 'gst', '567891234RT0001', 'qst', '5678912340TQ0001', 'mandataries_id', '1',
                   'address', 'rue Principale', 'apt', '', 'civic_number', '100', 'city', 'Montréal', 'postal', 'H2X 1A1',
@@ -63,7 +64,11 @@ INSERT INTO system_users (id, attributes) VALUES
   (1, JSON_OBJECT('first_name', 'Marie', 'family_name', 'Tremblay', 'email', 'marie@example.com', 'access_token', 'token1',
                   'picture', '', 'users_id', '1', 'password_expired', 'No', 'admin', 'Y')),
   (2, JSON_OBJECT('first_name', 'Luc', 'family_name', 'Gagnon', 'email', 'luc@example.com', 'access_token', 'token2',
-                  'picture', '', 'users_id', '1', 'password_expired', 'Yes', 'admin', 'N'));
+                  'picture', '', 'users_id', '1', 'password_expired', 'Yes', 'admin', 'N')),
+  (3, JSON_OBJECT('first_name', 'Julie', 'family_name', 'Roy', 'email', 'julie@example.com', 'access_token', 'token3',
+                  'picture', '', 'users_id', '1', 'password_expired', 'Yes', 'admin', 'N')),
+  (4, JSON_OBJECT('first_name', 'Paul', 'family_name', 'Côté', 'email', 'paul@example.com', 'access_token', 'token4',
+                  'picture', '', 'users_id', '1', 'password_expired', 'No', 'admin', 'N'));
 
 -- Catalogue. A threshold N of qc/fed_no_taxable_from taxes a line while its quantity is below N;
 -- 9999 is always taxed.

@@ -12,6 +12,8 @@
 '   GET  /apps/norrelix/api/clover                             {"elements":[payments],"href":"..."}
 '   POST /apps/system/api/validate_password.php                form user_id, password
 '        -> {"success":true,...} or {"success":false,...}, always HTTP 200
+'   POST /apps/system/api/change_password.php                  form user_id, password (the new one)
+'        stores the user's password; replies as validate_password.php, false for an unknown user
 '   GET  /apps/websites/pg/websites_orders?status=new&store_destination=   HTML list of orders
 '   GET  /apps/websites/pg/websites_order_items?orders_id=ID&access_token= HTML list of an order's items
 '   GET  /photos/<file>                                        the file from the photos folder, or 404
@@ -104,13 +106,13 @@ Module Program
 
         If route.StartsWith("/photos/") Then Return SendPhoto(ctx, Uri.UnescapeDataString(rawPath.Substring(8)))
 
-        Dim wantsPost = route = "/apps/norrelix/api/contacts/createcontact" OrElse route = "/apps/system/api/validate_password.php"
+        Dim wantsPost = route = "/apps/norrelix/api/contacts/createcontact" OrElse route.StartsWith("/apps/system/api/")
         Dim needsToken = route.StartsWith("/apps/norrelix/api/orders/") OrElse route.StartsWith("/apps/norrelix/api/contacts/")
         Select Case route
             Case "/apps/norrelix/api/orders/ordersgetnew", "/apps/norrelix/api/orders/ordersacknowledge",
                  "/apps/norrelix/api/orders/ordersgetitems", "/apps/norrelix/api/contacts/getall",
                  "/apps/norrelix/api/contacts/createcontact", "/apps/norrelix/api/clover",
-                 "/apps/system/api/validate_password.php",
+                 "/apps/system/api/validate_password.php", "/apps/system/api/change_password.php",
                  "/apps/websites/pg/websites_orders", "/apps/websites/pg/websites_order_items"
             Case Else
                 Return SendJson(ctx, 404, Problem("no such endpoint: " & rawPath))
@@ -172,14 +174,19 @@ Module Program
                 Return SendJson(ctx, 200, New JObject(New JProperty("elements", data("payments")),
                                                       New JProperty("href", "http://" & req.Url.Authority & rawPath)))
 
-            Case "/apps/system/api/validate_password.php"
+            Case "/apps/system/api/validate_password.php", "/apps/system/api/change_password.php"
                 Dim form = ReadBody(req).Split("&"c).Select(Function(p) p.Split({"="c}, 2)).
                     GroupBy(Function(kv) WebUtility.UrlDecode(kv(0))).
                     ToDictionary(Function(g) g.Key, Function(g) If(g.First().Length > 1, WebUtility.UrlDecode(g.First()(1)), ""))
                 Dim userId = If(form.ContainsKey("user_id"), form("user_id"), Nothing)
                 Dim password = If(form.ContainsKey("password"), form("password"), Nothing)
-                Dim ok = userId IsNot Nothing AndAlso password IsNot Nothing AndAlso
-                    data("users").OfType(Of JObject)().Any(Function(u) Field(u, "id") = userId AndAlso Field(u, "password") = password)
+                Dim changes = route = "/apps/system/api/change_password.php"
+                Dim user = data("users").OfType(Of JObject)().FirstOrDefault(Function(u) Field(u, "id") = userId AndAlso (changes OrElse Field(u, "password") = password))
+                Dim ok = userId IsNot Nothing AndAlso password IsNot Nothing AndAlso user IsNot Nothing
+                If ok AndAlso changes Then
+                    user("password") = password
+                    SaveData(data)
+                End If
                 Return SendJson(ctx, 200, If(ok, New JObject(New JProperty("success", True), New JProperty("user_id", userId)),
                                              New JObject(New JProperty("success", False), New JProperty("message", "Invalid user id or password"))))
 

@@ -67,6 +67,28 @@ Public Module Programa
         End Try
     End Function
 
+    ''' <summary>Answers DiaPasswordChange, which must name the user, with the new password typed twice.</summary>
+    Public Sub NuevoPassword(nombre As String, valor As String)
+        Ui.Expect("DiaPasswordChange", Sub(f)
+                                           Assert.Equal(nombre, Ui.Find(Of Label)(f, "Label1").Text)
+                                           Ui.Find(Of TextBox)(f, "TextBox2").Text = valor
+                                           Ui.Find(Of TextBox)(f, "TextBox3").Text = valor
+                                           Ui.Click(f, "ButtonX2")
+                                       End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' After a change the new password logs in with no expiry prompt and the old one is refused;
+    ''' user 1 is current again at the end.
+    ''' </summary>
+    Public Sub PasswordCambiado(usuario As String, nuevo As String, viejo As String)
+        Assert.True(P.CheckUser(usuario, nuevo))
+        Assert.Equal("No", Valor("SELECT JSON_VALUE(attributes, '$.password_expired') FROM system_users WHERE id = @p0", usuario))
+        Ui.Expect("DiaMensaje", Sub(f) Ui.Click(f, "ButtonX1"))
+        Assert.False(P.CheckUser(usuario, viejo))
+        Assert.True(P.CheckUser("1", "1234"))
+    End Sub
+
     ''' <summary>One value read from the database.</summary>
     Public Function Valor(sql As String, ParamArray parametros() As Object) As Object
         Using cn As New MySqlConnection(Conexion), cmd As New MySqlCommand(sql, cn)
