@@ -31,9 +31,14 @@ Public Class WebShopTests
         Return CType(datos("orders"), JArray).OfType(Of JObject)().First(Function(o) CInt(o("id")) = id)("status").ToString()
     End Function
 
-    ''' <summary>Acknowledges the orders shown (the message that follows is closed), then closes.</summary>
+    Private confirmadas As String
+
+    ''' <summary>Acknowledges the orders shown (the message that follows is kept and closed), then closes.</summary>
     Private Sub Reconocer(f As Form)
-        Venta.Aceptar("DiaMensaje")
+        Ui.Expect("DiaMensaje", Sub(m)
+            confirmadas = CType(m, DiaMensaje).Message
+            Ui.Click(m, "ButtonX1")
+        End Sub)
         Ui.Click(f, "ButtonX5")
         Ui.Click(f, "ButtonX2")
     End Sub
@@ -122,6 +127,20 @@ Public Class WebShopTests
         Assert.StartsWith("#W904|Ana Roy|DELIVERY|", campos)
         Assert.Contains("orders_id=904", campos)
         Assert.Equal("acknowledged", EstadoEnServidor(904))
+    End Sub
+
+    <Fact>
+    Public Sub The_sell_screen_captions_and_the_acknowledged_orders_message_show_texts_not_keys()
+        Dim botones As String = Nothing
+        Ui.Run(Sub()
+            Dim v = Venta.Abrir()
+            botones = String.Join("|", v.ButtonHoldOn.Text, v.Button13.Text, v.Button6.Text, v.Label5.Text)
+            NuevoPedido(906)
+            Ui.Expect("DiaOrdersAcknowledge", Sub(f) Reconocer(f))
+            Venta.Boton(v, "Button6")
+        End Sub)
+        Assert.Equal("En Attente|Retrait|Commandes Web|Tps", botones)
+        Assert.Equal("Commandes Confirmées : 906", confirmadas)
     End Sub
 
     <Fact>
