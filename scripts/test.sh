@@ -12,6 +12,8 @@ dotnet build "$ROOT/stubs/BackOffice/BackOffice.vbproj" -nologo -v q 2>&1 | grep
 RUNNER="$(ls -d "$HOME"/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)"
 cd "$ROOT/tests/bin/Debug/net48"
 NORROLIO_ROOT="$ROOT" mono "$RUNNER" Norrolio.Tests.dll -noshadow -parallel none -xml "$NORROLIO_RUN_DIR/results.xml" 2>&1 | tee "$NORROLIO_RUN_DIR/tests.log"
+# ... and stop it, so that scripts/start.sh starts its own on the program's data file.
+pkill -f "BackOffice.exe ${NORROLIO_BO_PORT:-8077} " || true
 total=$(grep -o 'total="[0-9]*"' "$NORROLIO_RUN_DIR/results.xml" 2>/dev/null | head -1 | grep -o '[0-9]*')
 failed=$(grep -o 'failed="[0-9]*"' "$NORROLIO_RUN_DIR/results.xml" 2>/dev/null | head -1 | grep -o '[0-9]*')
 errors=$(grep -o 'errors="[0-9]*"' "$NORROLIO_RUN_DIR/results.xml" 2>/dev/null | head -1 | grep -o '[0-9]*')
