@@ -18,7 +18,6 @@ Partial Class DiaOrders
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
-        Me.Personas = New System.Windows.Forms.ComboBox()
         Me.ButtonNew = New DevComponents.DotNetBar.ButtonX()
         Me.ButtonUpdate = New DevComponents.DotNetBar.ButtonX()
         Me.ButtonPay = New DevComponents.DotNetBar.ButtonX()
@@ -38,18 +37,9 @@ Partial Class DiaOrders
         Me.DataGridView1.Size = New System.Drawing.Size(660, 300)
         Me.DataGridView1.TabIndex = 0
         '
-        'Personas
-        '
-        Me.Personas.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Personas.Font = New System.Drawing.Font("Arial", 12.0!)
-        Me.Personas.Location = New System.Drawing.Point(12, 325)
-        Me.Personas.Name = "Personas"
-        Me.Personas.Size = New System.Drawing.Size(320, 27)
-        Me.Personas.TabIndex = 1
-        '
         'ButtonNew
         '
-        Me.ButtonNew.Location = New System.Drawing.Point(342, 318)
+        Me.ButtonNew.Location = New System.Drawing.Point(12, 318)
         Me.ButtonNew.Name = "ButtonNew"
         Me.ButtonNew.Size = New System.Drawing.Size(160, 40)
         Me.ButtonNew.TabIndex = 2
@@ -84,7 +74,6 @@ Partial Class DiaOrders
         Me.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
         Me.ClientSize = New System.Drawing.Size(684, 442)
         Me.Controls.Add(Me.DataGridView1)
-        Me.Controls.Add(Me.Personas)
         Me.Controls.Add(Me.ButtonNew)
         Me.Controls.Add(Me.ButtonUpdate)
         Me.Controls.Add(Me.ButtonPay)
@@ -98,7 +87,6 @@ Partial Class DiaOrders
     End Sub
 
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
-    Friend WithEvents Personas As System.Windows.Forms.ComboBox
     Friend WithEvents ButtonNew As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ButtonUpdate As DevComponents.DotNetBar.ButtonX
     Friend WithEvents ButtonPay As DevComponents.DotNetBar.ButtonX

@@ -7,16 +7,6 @@ Imports MySql.Data.MySqlClient
 Public Class DiaOrders
 
     Private Sub DiaOrders_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Using cn As New MySqlConnection(Principal.Coneccion)
-            Dim tabla As New DataTable
-            Dim sql As String = "SELECT person_id, CONCAT(first_name, ' ', family_name, ' ', phone) AS nombre FROM pos_persons ORDER BY first_name"
-            Using da As New MySqlDataAdapter(sql, cn)
-                da.Fill(tabla)
-            End Using
-            Personas.DisplayMember = "nombre"
-            Personas.ValueMember = "person_id"
-            Personas.DataSource = tabla
-        End Using
         ListarOrdenes()
     End Sub
 
@@ -37,14 +27,26 @@ Public Class DiaOrders
     End Sub
 
     ''' <summary>
-    ''' Creates an empty order for the chosen customer, delivered tomorrow, and opens it.
+    ''' Creates an empty order, delivered tomorrow, for the contact chosen in DiaFindPersonas (added to
+    ''' pos_persons when it isn't there), and opens it.
     ''' </summary>
     Private Sub ButtonNew_Click(sender As Object, e As EventArgs) Handles ButtonNew.Click
-        If Personas.SelectedValue Is Nothing Then Exit Sub
-        Dim persona As Double = Convert.ToDouble(Personas.SelectedValue)
-        DatabaseSql.CrearOrdenPedido(persona, Format(Now.AddDays(1), "dd/MM/yyyy HH:mm"), "", 0, 0)
-        Dim orden As String = DatabaseSql.Getpidordenfuturo(persona)
-        AbrirOrden(persona, orden)
+        Dim buscar As New DiaFindPersonas
+        If buscar.ShowDialog() = DialogResult.OK Then
+            Dim persona As Double = buscar.VIdPersona
+            If Not DatabaseSql.CheckifIdPersonaExists(persona) Then
+                Dim cmd As New MySqlCommand("INSERT INTO pos_persons (person_id, first_name, family_name, phone) VALUES (@P_PERSON, @P_FIRST, @P_FAMILY, @P_PHONE)", New MySqlConnection(Principal.Coneccion))
+                cmd.Parameters.AddWithValue("@P_PERSON", persona)
+                cmd.Parameters.AddWithValue("@P_FIRST", buscar.VFirstName)
+                cmd.Parameters.AddWithValue("@P_FAMILY", buscar.VFamilyName)
+                cmd.Parameters.AddWithValue("@P_PHONE", buscar.VPHONE)
+                DatabaseSql.ExecuteProcedureCmd(cmd)
+            End If
+            DatabaseSql.CrearOrdenPedido(persona, Format(Now.AddDays(1), "dd/MM/yyyy HH:mm"), "", 0, 0)
+            Dim orden As String = DatabaseSql.Getpidordenfuturo(persona)
+            AbrirOrden(persona, orden)
+        End If
+        buscar.Dispose()
     End Sub
 
     Private Sub ButtonUpdate_Click(sender As Object, e As EventArgs) Handles ButtonUpdate.Click

@@ -355,6 +355,9 @@ Public Class DiaOrdersUpdate
             Cmd.Parameters.AddWithValue("@P_ORDER", IdOrder)
             Cmd.Parameters.AddWithValue("@P_PERSON", IDpersona)
             DatabaseSql.ExecuteProcedureCmd(Cmd)
+            ' The total is what the saved lines come to at the catalogue's prices, as the cart charges them.
+            Cmd.CommandText = "UPDATE pos_orders po SET po.total = (SELECT IFNULL(SUM(d.quantity * JSON_UNQUOTE(JSON_EXTRACT(p.attributes, '$.price'))), 0) FROM pos_orders_det d, norrelix_products p WHERE d.order_id = po.order_id AND d.person_id = po.person_id AND p.id = d.idproduct) WHERE po.order_id = @P_ORDER AND po.person_id = @P_PERSON"
+            DatabaseSql.ExecuteProcedureCmd(Cmd)
             ' Reloading shows the values as stored, including the recomputed ITEMS count.
             GetOrder()
             Codigos.ShowMensaje("Order for " + LName.Text + " Has been updated")

@@ -178,11 +178,38 @@ Public Class HoldOrderTests
     End Sub
 
     <Fact>
-    Public Sub A_customer_order_is_created_changed_brought_to_the_cart_and_paid()
+    Public Sub A_customer_created_in_Clients_gets_an_order_from_Commandes_that_is_changed_and_paid_at_its_total()
         Dim recibo, orden As Integer
+        Dim persona As Double
+        Dim pedidos As String = Nothing
         Ui.Run(Sub()
                    Dim v = Venta.Abrir()
+                   Ui.Expect("DiaFindPersonas", Sub(f)
+                                                    Ui.Expect("DiaCreatePersonas", Sub(c)
+                                                                                       Ui.Find(Of Control)(c, "LName").Text = "Sophie"
+                                                                                       Ui.Find(Of Control)(c, "FamilyName").Text = "Roy"
+                                                                                       Ui.Find(Of Control)(c, "PHONE").Text = "(819) 555-0177"
+                                                                                       Ui.Click(c, "OK_Button")
+                                                                                   End Sub)
+                                                    Ui.Click(f, "ButtonX3")
+                                                    Assert.Equal("SOPHIE", Ui.Find(Of DataGridView)(f, "DataGrid_Personas").Rows(0).Cells(1).Value)
+                                                    Ui.Click(f, "Cancel_Button")
+                                                End Sub)
+                   Venta.Boton(v, "ButtonX5")
+
                    Ui.Expect("DiaOrders", Sub(f)
+                                              ' The order's customer is found again, by phone, among the back office's contacts.
+                                              Ui.Expect("DiaFindPersonas", Sub(b)
+                                                                               Ui.Find(Of Control)(b, "PHONE").Text = "819 555"
+                                                                               Ui.Click(b, "ButtonX4")
+                                                                               Dim personas = Ui.Find(Of DataGridView)(b, "DataGrid_Personas")
+                                                                               Assert.Equal(1, personas.Rows.Count)
+                                                                               Assert.Equal("ROY", personas.Rows(0).Cells(2).Value)
+                                                                               Elegir(personas, 0)
+                                                                               pedidos = DirectCast(b, DiaFindPersonas).SQL
+                                                                               persona = DirectCast(b, DiaFindPersonas).VIdPersona
+                                                                               Ui.Click(b, "OK_Button")
+                                                                           End Sub)
                                               Ui.Expect("DiaOrdersUpdate", Sub(u)
                                                                                Ui.Expect("DiaItemsFind", Sub(i)
                                                                                                              Dim buscar = DirectCast(i, DiaItemsFind)
@@ -191,6 +218,7 @@ Public Class HoldOrderTests
                                                                                                              Ui.Click(buscar.ArregloProductos(buscar.BuscarIndice(8)).Imagen)
                                                                                                              Ui.Click(i, "ButtonX2")
                                                                                                          End Sub)
+                                                                               Assert.Equal("SOPHIE ROY", Ui.Find(Of Control)(u, "LName").Text)
                                                                                Ui.Click(u, "ButtonX4")
                                                                                Venta.Aceptar("DiaMensaje")
                                                                                Ui.Click(u, "ButtonX5")
@@ -198,9 +226,10 @@ Public Class HoldOrderTests
                                                                                Ui.Click(u, "ButtonX2")
                                                                            End Sub)
                                               Ui.Click(f, "ButtonNew")
-                                              orden = CInt(Programa.Valor("SELECT MAX(order_id) FROM pos_orders WHERE person_id = 1"))
+                                              orden = CInt(Programa.Valor("SELECT MAX(order_id) FROM pos_orders WHERE person_id = @p0", persona))
                                               Dim lista = Ui.Find(Of DataGridView)(f, "DataGridView1")
-                                              lista.CurrentCell = lista(0, lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("order_id").Value) = orden).Index)
+                                              Dim fila = Function() lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CDbl(r.Cells("person_id").Value) = persona AndAlso CInt(r.Cells("order_id").Value) = orden)
+                                              lista.CurrentCell = lista(0, fila().Index)
                                               ' Changed: one more juice.
                                               Ui.Expect("DiaOrdersUpdate", Sub(u)
                                                                                Dim lineas = Ui.Find(Of DataGridView)(u, "DataGridView1")
@@ -212,54 +241,23 @@ Public Class HoldOrderTests
                                                                                Ui.Click(u, "ButtonX2")
                                                                            End Sub)
                                               Ui.Click(f, "ButtonUpdate")
-                                              lista.CurrentCell = lista(0, lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("order_id").Value) = orden).Index)
+                                              ' 2 x 2.25 + 2 x 2.00 at the catalogue's prices.
+                                              Assert.Equal(8.5D, CDec(fila().Cells("total").Value))
+                                              lista.CurrentCell = lista(0, fila().Index)
                                               Ui.Click(f, "ButtonPay")
                                           End Sub)
                    Venta.Boton(v, "Button3")
                    Assert.Equal("Muffin x2 @2.25|Jus x2 @2", Lineas(v))
                    Assert.Equal(1, v.DataGridOrders.Rows.Count)
+                   Assert.Equal(8.5, CDbl(v.DataGridOrders.Rows(0).Cells(1).Value))
                    Cobro.Pagar(v, "Credit")
                    recibo = Cobro.UltimaVenta()
                    Assert.Equal(0, v.DataGridOrders.Rows.Count)
                End Sub)
-        Assert.Equal(8.5D, CDec(Cobro.Campo(recibo, "subtotal")))
-        Assert.Equal("Y", Programa.Valor("SELECT paid FROM pos_orders WHERE person_id = 1 AND order_id = @p0", orden))
-        Assert.Equal(recibo, CInt(Programa.Valor("SELECT idpurchase FROM pos_orders WHERE person_id = 1 AND order_id = @p0", orden)))
-    End Sub
-
-    <Fact>
-    Public Sub A_customer_is_created_in_the_back_office_and_found_by_name_and_phone()
-        Ui.Run(Sub()
-                   Dim v = Venta.Abrir()
-                   Ui.Expect("DiaFindPersonas", Sub(f)
-                                                    Ui.Expect("DiaCreatePersonas", Sub(c)
-                                                                                       Ui.Find(Of Control)(c, "LName").Text = "Sophie"
-                                                                                       Ui.Find(Of Control)(c, "FamilyName").Text = "Roy"
-                                                                                       Ui.Find(Of Control)(c, "PHONE").Text = "(819) 555-0177"
-                                                                                       Ui.Click(c, "OK_Button")
-                                                                                   End Sub)
-                                                    Ui.Click(f, "ButtonX3")
-                                                    Dim lista = Ui.Find(Of DataGridView)(f, "DataGrid_Personas")
-                                                    Assert.Equal("SOPHIE", lista.Rows(0).Cells(1).Value)
-                                                    Ui.Click(f, "Cancel_Button")
-                                                End Sub)
-                   Venta.Boton(v, "ButtonX5")
-
-                   ' Opened again, the list comes from the back office.
-                   Ui.Expect("DiaFindPersonas", Sub(f)
-                                                    Ui.Find(Of Control)(f, "PHONE").Text = "819 555"
-                                                    Ui.Click(f, "ButtonX4")
-                                                    Dim lista = Ui.Find(Of DataGridView)(f, "DataGrid_Personas")
-                                                    Assert.Equal(1, lista.Rows.Count)
-                                                    Assert.Equal("ROY", lista.Rows(0).Cells(2).Value)
-                                                    Elegir(lista, 0)
-                                                    Assert.True(Ui.Find(Of Control)(f, "OK_Button").Enabled)
-                                                    Ui.Click(f, "OK_Button")
-                                                    Assert.Equal("SOPHIE", DirectCast(f, DiaFindPersonas).VFirstName)
-                                                End Sub)
-                   Venta.Boton(v, "ButtonX5")
-               End Sub)
         Assert.Contains("Sophie", IO.File.ReadAllText(Programa.BackOfficeData))
+        Assert.Equal(8.5D, CDec(Cobro.Campo(recibo, "subtotal")))
+        ' The order is the one Clients lists for that contact, paid by the sale.
+        Assert.Equal(orden, CInt(Programa.Valor("SELECT order_id FROM (" & pedidos & ") o WHERE paid = 'Y' AND idpurchase = @p0", recibo)))
     End Sub
 
     <Fact>

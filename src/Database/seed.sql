@@ -127,7 +127,7 @@ INSERT INTO norrelix_withdrawals_subcategories (id, attributes) VALUES
 
 INSERT INTO pos_cases (caseid) VALUES ('000-000');
 INSERT INTO pos_messages (message_date, message) VALUES (NULL, 'Bonne journée!');
-INSERT INTO pos_persons (person_id, first_name, family_name, phone) VALUES (1, 'Jean', 'Côté', '514-555-0101');
+INSERT INTO pos_persons (person_id, first_name, family_name, phone) VALUES (1, 'Marie', 'Tremblay', '(514) 555-0101'), (2, 'Luc', 'Gagnon', '438-555-0199');
 
 -- Labels of the messages the start-up adds (the others fall back to their key).
 INSERT INTO system_languages_labels (attributes) VALUES
