@@ -46,7 +46,7 @@ Public Class DiaPayByCash
         Traducir()
         Me.CARD_INFO.Text = Me.CARD_TEXT_INFO
         ' Both branches disable the two amount boxes. The amount can only be entered through the
-        ' buttons.
+        ' buttons, or comes with the card terminal's payment.
         If isClover = True Then
             Me.Panel1.Visible = False
             Me.WebBrowser1.Visible = True
@@ -54,6 +54,7 @@ Public Class DiaPayByCash
             Me.WebBrowser1.BringToFront()
             TEXTMONTOPAGADO_Integer.Enabled = False
             TEXTMONTOPAGADODEcimals.Enabled = False
+            Me.actualizar()
         Else
             Me.Panel1.Visible = True
             Me.WebBrowser1.Visible = False

@@ -141,6 +141,7 @@ Public Class DiaPayOther
         ' TOTAL must be set before the form loads so the first balance shows the full amount.
         Actualizar()
         Traducir()
+        Me.TEXTTOTAL.Text = NORRELIX_MY_DECIMALFORMAT(TOTAL)
     End Sub
 
     Private Sub ButtonX10_Click(sender As Object, e As EventArgs) Handles ButtonX10.Click

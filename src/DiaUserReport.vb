@@ -137,7 +137,7 @@ Public Class DiaUserReport
                         Quebec_NoTrans.Text = "0000-0000-0000-0000"
                         Quebec_NoTrans.ForeColor = Color.LightGray
                     End If
-                    Quebec_Date.Text = ControllerEpson.FormatDateTimeString(Quebec_Date.Text)
+                    Quebec_Date.Text = ControllerEpson.FormatDateTimeString(UserReport("report_created_at").ToString)
                     Quebec_IDAPPRL.Text = Principal.RevenuQuebecIdentifiers.idapprl
                 Else
                     Quebec_NoTrans.Text = "0000-0000-0000-0000"

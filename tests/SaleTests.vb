@@ -1,3 +1,4 @@
+Imports Newtonsoft.Json.Linq
 Imports Norrolio
 
 ''' <summary>
@@ -35,18 +36,54 @@ Public Class SaleTests
     End Sub
 
     <Fact>
-    Public Sub A_split_payment_records_each_tender()
+    Public Sub A_card_payment_found_on_the_terminal_is_recorded_as_credit_once()
+        Dim desde As DateTime = DateTime.Now.AddSeconds(-1)
+        Dim tarjetas As New List(Of String), recibos As New List(Of Integer)
+        ' The terminal took one Café (2.87) by card.
+        Dim datos = JObject.Parse(IO.File.ReadAllText(Programa.BackOfficeData))
+        CType(datos("payments"), JArray).Add(JObject.FromObject(New With {.id = "PAYT1", .amount = 287, .tipAmount = 0, .taxAmount = 37,
+            .result = "SUCCESS", .cardTransaction = New With {.last4 = "4242", .cardType = "VISA", .transactionNo = "000123", .authCode = "AUTH77"}}))
+        IO.File.WriteAllText(Programa.BackOfficeData, datos.ToString())
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   ' The next Café by card is not matched to the same payment: its amount is entered.
+                   For Each exacto In {False, True}
+                       Venta.Tocar(v, 1)
+                       Ui.Expect("DiaTipoPago", Sub(f) Ui.Click(f, "ButtonCredit"))
+                       Ui.Expect("DiaPayByCash", Sub(f)
+                                                     tarjetas.Add(Ui.Find(Of Control)(f, "CARD_INFO").Text)
+                                                     If exacto Then Ui.Click(f, "OK_Button")
+                                                     Ui.Click(f, "ButtonX2")
+                                                 End Sub)
+                       Venta.Confirmar()
+                       Cobro.Recibo()
+                       Venta.Boton(v, "ButtonVender")
+                       recibos.Add(Cobro.UltimaVenta())
+                   Next
+               End Sub)
+        Assert.Equal({"VISA ****4242 AUTH77", ""}, tarjetas)
+        Assert.Equal("CREDIT", Cobro.Campo(recibos(0), "typepayment"))
+        Assert.Equal(2.87D, CDec(Cobro.Campo(recibos(0), "totalcredit")))
+        Assert.Equal("PAYT1", Cobro.Campo(recibos(0), "NORRELIX_PAYMENT_INFO_ID"))
+        Assert.Matches("CREDIT +2\.87", Cobro.Impreso(desde, "RECEIPT " & recibos(0) & " ", "CREDIT"))
+        Assert.IsType(Of DBNull)(Cobro.Campo(recibos(1), "NORRELIX_PAYMENT_INFO_ID"))
+    End Sub
+
+    <Fact>
+    Public Sub A_split_payment_records_each_tender_and_keeps_the_cash_less_the_change()
         Dim recibo As Integer
+        Dim total As String = Nothing
         Ui.Run(Sub()
                    Dim v = Venta.Abrir()
                    Venta.Tocar(v, 8)
                    Venta.Tocar(v, 8)
-                   ' 4.00 + 0.20 + 0.40 = 4.60: 3.00 by debit, 1.60 in cash.
+                   ' 4.00 + 0.20 + 0.40 = 4.60: 3.00 by debit, 5.00 in cash, 3.40 back.
                    Ui.Expect("DiaTipoPago", Sub(f) Ui.Click(f, "ButtonOther"))
                    Ui.Expect("DiaPayOther", Sub(f)
+                                                total = Ui.Find(Of Control)(f, "TEXTTOTAL").Text
                                                 Venta.Teclear("3")
                                                 Ui.MouseClick(Ui.Find(Of Control)(f, "Debit1"))
-                                                Venta.Teclear("1.60")
+                                                Venta.Teclear("5")
                                                 Ui.MouseClick(Ui.Find(Of Control)(f, "Cash"))
                                                 Ui.Click(f, "ButtonX2")
                                             End Sub)
@@ -55,9 +92,11 @@ Public Class SaleTests
                    Venta.Boton(v, "ButtonVender")
                    recibo = Cobro.UltimaVenta()
                End Sub)
+        Assert.Equal("4,60", total)
         Assert.Equal("OTHER", Cobro.Campo(recibo, "typepayment"))
         Assert.Equal(3D, CDec(Cobro.Campo(recibo, "totaldebit")))
         Assert.Equal(1.6D, CDec(Cobro.Campo(recibo, "totalcash")))
+        Assert.Equal(3.4D, CDec(Cobro.Campo(recibo, "vuelto")))
         Assert.Equal(4.6D, CDec(Cobro.Campo(recibo, "total")))
     End Sub
 
@@ -90,6 +129,7 @@ Public Class SaleTests
                    Assert.Equal(antes + 1, anulada)
                    Assert.Equal("CANCELED-TRANS", Cobro.Campo(anulada, "typepayment"))
                    Assert.Equal("Yes", Cobro.Campo(anulada, "end_cycle"))
+                   Assert.Equal("Yes", Cobro.Campo(anulada, "SentToRevenueQuebec"))
                    Assert.True(CLng(Programa.Valor("SELECT COUNT(*) FROM norrelix_journal WHERE bills_id = @p0", anulada)) > 0)
                    Assert.Equal(0, v.DataGridView1.Rows.Count)
                    Assert.False(Programa.P.Transsaction_Open)

@@ -103,6 +103,7 @@ Public Class WebSrmTests
     <Fact>
     Public Sub With_sending_off_sales_stay_pending_are_counted_and_are_resent_from_the_sell_screen()
         Dim recibo, enLista As Integer
+        Dim principal As String = Nothing
         Ui.Run(Sub()
             Dim v = Venta.Abrir()
             Try
@@ -122,6 +123,12 @@ Public Class WebSrmTests
             End Sub)
             Venta.Boton(v, "Button2")
             Assert.Equal("No", Cobro.Campo(recibo, "SentToRevenueQuebec"))
+            ' Left pending, the main window counts it.
+            Ui.Expect("DiaPendingRevenue", Sub(f) Ui.Click(f, "ButtonX1"))
+            Venta.Confirmar()
+            Venta.Boton(v, "ButtonSalir")
+            Assert.EndsWith(": " & Pendientes(), Programa.P.PendingRevenue.Text)
+            v = Venta.Abrir()
             ' The count's label resends it.
             Ui.Expect("DiaPendingRevenue", Sub(f)
                 Venta.Aceptar("DiaMensaje")
@@ -130,7 +137,11 @@ Public Class WebSrmTests
             End Sub)
             Venta.Boton(v, "NoBatchestosentRevenueLabel")
             Assert.Equal("", v.NoBatchestosentRevenueLabel.Text)
+            Venta.Confirmar()
+            Venta.Boton(v, "ButtonSalir")
+            principal = Programa.P.PendingRevenue.Text
         End Sub)
+        Assert.Equal("", principal)
         Assert.True(enLista >= 1)
         Assert.Equal("Yes", Cobro.Campo(recibo, "SentToRevenueQuebec"))
         Assert.Equal(0, Pendientes())
@@ -235,7 +246,7 @@ Public Class WebSrmTests
     <Fact>
     Public Sub The_user_report_is_made_sent_and_printed()
         Dim desde As DateTime
-        Dim numero As String = Nothing
+        Dim numero As String = Nothing, fecha As String = Nothing
         Dim qr As Image = Nothing
         Ui.Run(Sub()
             Dim v = Venta.Abrir()
@@ -247,6 +258,7 @@ Public Class WebSrmTests
                 Ui.Expect("DiaUserReport", Sub(f)
                     Ui.Click(f, "REFUND_PARTIAL")
                     numero = Ui.Find(Of Control)(f, "Quebec_NoTrans").Text
+                    fecha = Ui.Find(Of Control)(f, "Quebec_Date").Text
                     qr = Ui.Find(Of PictureBox)(f, "QRPicture").Image
                     Ui.Click(f, "ButtonX1")
                 End Sub)
@@ -260,6 +272,8 @@ Public Class WebSrmTests
         Dim noDoc As String = Json("pos_user_reports", "response_transaction", "NoDoc", id)
         Assert.Matches("^\d{4}-\d{4}-\d{4}-\d{4}$", noDoc)
         Assert.Equal(noDoc, numero)
+        Dim creado As String = CStr(Programa.Valor("SELECT report_created_at FROM pos_user_reports WHERE id = @p0", id))
+        Assert.Equal(DateTime.ParseExact(creado, "yyyyMMddHHmmss", Nothing).ToString("yyyy-MM-dd HH:mm:ss"), fecha)
         Assert.NotNull(qr)
         Assert.Contains("RAPPORT DE L'UTILISATEUR", Cobro.UltimoPdf(desde))
     End Sub

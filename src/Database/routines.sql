@@ -884,7 +884,8 @@ END$$
 
 -- Annual user report of a till ("rapport de l'utilisateur"): one new pos_user_reports row for the year with the
 -- mandatary, the user, the till's tax-authority identity, the last transaction of the year, the sums of the year's
--- sales (see the rule at the top of this file; training bills left out) and the printable text in line1.
+-- sales (see the rule at the top of this file; training bills left out) and the printable text in line1;
+-- report_created_at holds the report's date as WEB-SRM writes dates (yyyyMMddHHmmss).
 DROP PROCEDURE IF EXISTS NORRELIX_USER_REPORT$$
 CREATE PROCEDURE NORRELIX_USER_REPORT(IN P_YEAR TEXT, IN P_IDCASHIER TEXT)
 BEGIN
@@ -1017,7 +1018,7 @@ BEGIN
     (v_year, v_idcashier, v_mandatary_name, v_tps_no, v_tvq_no, v_user_name, v_address, v_address2,
      v_last_trans, v_last_total, v_last_form, v_last_dest, v_last_created,
      v_last_sent, v_last_notrans, v_idapprl, v_sev, v_version,
-     DATE_FORMAT(IFNULL(v_login_at, v_now), '%Y-%m-%d %H:%i:%s'), DATE_FORMAT(v_now, '%Y-%m-%d %H:%i:%s'),
+     DATE_FORMAT(IFNULL(v_login_at, v_now), '%Y-%m-%d %H:%i:%s'), DATE_FORMAT(v_now, '%Y%m%d%H%i%s'),
      v_count, v_count_paid, v_subtotal, v_tps, v_tvq, v_total, v_adjust, v_total + v_adjust, v_text, 'No');
 END$$
 
