@@ -78,6 +78,8 @@ Public Class DiaOrders
         venta.ArregloOrdenesToPay(x).Total = Convert.ToDouble(fila.Cells("total").Value)
         venta.DataGridOrders.Rows.Add(venta.ArregloOrdenesToPay(x).PersonName, venta.ArregloOrdenesToPay(x).Total, venta.ArregloOrdenesToPay(x).PersonID, venta.ArregloOrdenesToPay(x).Order_id)
         venta.DataGridOrders.Visible = True
+        ' The list lies under the sell screen's information box.
+        venta.DataGridOrders.BringToFront()
         venta.ContadorOrdenesToPay = x + 1
         ' The cart is rebuilt from every order listed to be paid.
         venta.DataGridView1.Rows.Clear()

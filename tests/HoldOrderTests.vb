@@ -250,6 +250,8 @@ Public Class HoldOrderTests
                    Assert.Equal("Muffin x2 @2.25|Jus x2 @2", Lineas(v))
                    Assert.Equal(1, v.DataGridOrders.Rows.Count)
                    Assert.Equal(8.5, CDbl(v.DataGridOrders.Rows(0).Cells(1).Value))
+                   ' Shown above the information box that shares its place.
+                   Assert.Equal(0, v.DataGridOrders.Parent.Controls.GetChildIndex(v.DataGridOrders))
                    Cobro.Pagar(v, "Credit")
                    recibo = Cobro.UltimaVenta()
                    Assert.Equal(0, v.DataGridOrders.Rows.Count)
