@@ -51,6 +51,8 @@ Partial Class DiaUnlockScreen
         '
         'ButtonUnlock
         '
+        Me.ButtonUnlock.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+        Me.ButtonUnlock.ForeColor = System.Drawing.Color.White
         Me.ButtonUnlock.Location = New System.Drawing.Point(80, 175)
         Me.ButtonUnlock.Name = "ButtonUnlock"
         Me.ButtonUnlock.Size = New System.Drawing.Size(260, 60)

@@ -453,6 +453,7 @@ Partial Public Class PrFormSell
 
             Call BorrarHoldOn(Principal.ACTUALHOLDON)
             Principal.ACTUALHOLDON = Nothing
+            Principal.Transsaction_Open = False
             Descuento = 0
             LimpiarGrid(datagridview1)
             If PersonasHoldOnAmount(IdCashier) > 0 Then

@@ -174,6 +174,10 @@ Public Class HoldOrderTests
                    Venta.Boton(v, "ButtonHoldOn")
                    Assert.Equal(0L, Retenidas("TABLE 4"))
                    Assert.Equal(0L, CLng(Programa.Valor("SELECT COUNT(*) FROM pos_hold_on_det WHERE NAME IN ('TABLE 3', 'TABLE 4')")))
+                   ' With the resumed hold deleted no sale is open: the exit button leaves.
+                   Venta.Confirmar()
+                   Venta.Boton(v, "ButtonSalir")
+                   Assert.True(v.IsDisposed)
                End Sub)
     End Sub
 
@@ -260,6 +264,39 @@ Public Class HoldOrderTests
         Assert.Equal(8.5D, CDec(Cobro.Campo(recibo, "subtotal")))
         ' The order is the one Clients lists for that contact, paid by the sale.
         Assert.Equal(orden, CInt(Programa.Valor("SELECT order_id FROM (" & pedidos & ") o WHERE paid = 'Y' AND idpurchase = @p0", recibo)))
+    End Sub
+
+    <Fact>
+    Public Sub A_cancelled_order_stays_listed_unpayable_until_activated_again_and_paid()
+        Programa.Ejecutar("INSERT INTO pos_orders (order_id, person_id, dateorder, datedelivery, items, total) VALUES (901, 2, NOW(), NOW(), 1, 2.25)")
+        Programa.Ejecutar("INSERT INTO pos_orders_det (order_id, person_id, idproduct, quantity, cost) VALUES (901, 2, 9, 1, 2.25)")
+        Dim recibo As Integer
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Ui.Expect("DiaOrders", Sub(f)
+                                              Dim lista = Ui.Find(Of DataGridView)(f, "DataGridView1")
+                                              Dim fila = Function() lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("order_id").Value) = 901)
+                                              For Each paso In {"Canceled", "Posted"}
+                                                  lista.CurrentCell = lista(0, fila().Index)
+                                                  Ui.Expect("DiaOrdersUpdate", Sub(u)
+                                                                                   Ui.Expect("DiaYesNo", Sub(y) Ui.Click(y, "OK_Button"))
+                                                                                   Ui.Click(u, "BStatus")
+                                                                                   Assert.Equal(paso, Ui.Find(Of Control)(u, "LStatus").Text)
+                                                                                   Ui.Click(u, "ButtonX2")
+                                                                               End Sub)
+                                                  Ui.Click(f, "ButtonUpdate")
+                                                  Assert.Equal(paso, fila().Cells("status").Value)
+                                                  lista.CurrentCell = lista(0, fila().Index)
+                                                  Ui.Click(f, "ButtonPay")
+                                                  Assert.Equal(paso = "Posted", f.IsDisposed OrElse Not f.Visible)
+                                              Next
+                                          End Sub)
+                   Venta.Boton(v, "Button3")
+                   Assert.Equal("Muffin x1 @2.25", Lineas(v))
+                   Cobro.Pagar(v, "Credit")
+                   recibo = Cobro.UltimaVenta()
+               End Sub)
+        Assert.Equal("Y", Programa.Valor("SELECT paid FROM pos_orders WHERE order_id = 901 AND idpurchase = @p0", recibo))
     End Sub
 
     <Fact>

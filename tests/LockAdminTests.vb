@@ -10,7 +10,9 @@ Public Class LockAdminTests
         Ui.Run(Sub()
                    Dim v = Venta.Abrir()
                    Dim antes = CLng(Programa.Valor("SELECT COUNT(*) FROM pos_audit_users"))
+                   Dim boton As Button = Nothing
                    Ui.Expect("DiaUnlockScreen", Sub(f)
+                                                    boton = Ui.Find(Of Button)(f, "ButtonUnlock")
                                                     Ui.Find(Of TextBox)(f, "UserIdText").Text = "1"
                                                     Ui.Find(Of TextBox)(f, "PasswordText").Text = "mauvais"
                                                     Venta.Aceptar("DiaMensaje")
@@ -22,6 +24,8 @@ Public Class LockAdminTests
                                                     Ui.Click(f, "ButtonUnlock")
                                                 End Sub)
                    Venta.Boton(v, "ButtonX24")
+                   ' The unlock button's caption stands out from the button on the black form.
+                   Assert.NotEqual(boton.BackColor.ToArgb(), boton.ForeColor.ToArgb())
                    Assert.True(v.Visible)
                    Assert.Equal("1", Programa.P.CurrentUser.id)
                    Assert.StartsWith("Marie", v.LUSUARIO.Text)

@@ -170,6 +170,12 @@ Public Class SellScreenTests
                    ' Each button of the Operations page has a slot of its own.
                    Assert.Empty(From a In operaciones, b In operaciones Where a IsNot b AndAlso a.Bounds.IntersectsWith(b.Bounds) Select a.Name & "/" & b.Name)
                    panel.Expanded = False
+                   ' Each product tile's picture, name and price shows in its category page: none runs past
+                   ' the page's right edge, and the middle of each lies above the page's bottom edge.
+                   For Each pagina As TabPage In v.TabControl1.TabPages
+                       v.TabControl1.SelectedTab = pagina
+                       Assert.Empty(From c In pagina.Controls.Cast(Of Control)() Where c.Visible AndAlso (c.Right > pagina.ClientSize.Width OrElse c.Top + c.Height \ 2 > pagina.ClientSize.Height) Select pagina.Text & " " & c.Text & " " & c.Bounds.ToString() & " in " & pagina.ClientSize.ToString())
+                   Next
                    Ui.Expect("DiaCombos", Sub(f)
                                               Entero(Ui.Find(Of Control)(f, "ButtonX1"))
                                               Entero(Ui.Find(Of Control)(f, "ButtonX2"))
