@@ -1,8 +1,8 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' The customers' orders (pos_orders) not paid yet: create one for a customer, change it in
-''' DiaOrdersUpdate, or bring it to the sell screen to be paid.
+''' The customers' orders (pos_orders) not paid yet, cancelled ones too: create one for a customer,
+''' change, cancel or activate it in DiaOrdersUpdate, or bring it to the sell screen to be paid.
 ''' </summary>
 Public Class DiaOrders
 
@@ -13,11 +13,11 @@ Public Class DiaOrders
     Public Sub ListarOrdenes()
         Dim sql As String = "
                 SELECT po.person_id, po.order_id, CONCAT(p.first_name, ' ', p.family_name) AS nombre,
-                       DATE_FORMAT(po.datedelivery, '%Y-%m-%d %H:%i') AS livraison, po.items, po.total
+                       DATE_FORMAT(po.datedelivery, '%Y-%m-%d %H:%i') AS livraison, po.items, po.total,
+                       CASE po.status WHEN 'P' THEN 'Posted' WHEN 'X' THEN 'Canceled' ELSE po.status END AS status
                   FROM pos_orders po, pos_persons p
                  WHERE p.person_id = po.person_id
                    AND po.paid = 'N'
-                   AND po.status <> 'X'
                  ORDER BY po.datedelivery"
         Dim ordenes As New DataTable
         Using cn As New MySqlConnection(Principal.Coneccion), da As New MySqlDataAdapter(sql, cn)
@@ -65,10 +65,10 @@ Public Class DiaOrders
 
     ''' <summary>
     ''' Brings the chosen order to the sell screen with the others already listed there; the sale
-    ''' marks them paid.
+    ''' marks them paid. A cancelled order isn't brought.
     ''' </summary>
     Private Sub ButtonPay_Click(sender As Object, e As EventArgs) Handles ButtonPay.Click
-        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        If DataGridView1.CurrentRow Is Nothing OrElse DataGridView1.CurrentRow.Cells("status").Value = "Canceled" Then Exit Sub
         Dim venta As PrFormSell = Principal.FormaVender
         Dim fila As DataGridViewRow = DataGridView1.CurrentRow
         Dim x As Integer = venta.ContadorOrdenesToPay
