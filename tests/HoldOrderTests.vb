@@ -275,9 +275,9 @@ Public Class HoldOrderTests
                    Dim v = Venta.Abrir()
                    Ui.Expect("DiaOrders", Sub(f)
                                               Dim lista = Ui.Find(Of DataGridView)(f, "DataGridView1")
-                                              Dim fila = Function() lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("order_id").Value) = 901)
+                                              Dim fila = Function() FilaDe(lista, 1, "901")
                                               For Each paso In {"Canceled", "Posted"}
-                                                  lista.CurrentCell = lista(0, fila().Index)
+                                                  lista.CurrentCell = lista(0, fila())
                                                   Ui.Expect("DiaOrdersUpdate", Sub(u)
                                                                                    Ui.Expect("DiaYesNo", Sub(y) Ui.Click(y, "OK_Button"))
                                                                                    Ui.Click(u, "BStatus")
@@ -285,8 +285,8 @@ Public Class HoldOrderTests
                                                                                    Ui.Click(u, "ButtonX2")
                                                                                End Sub)
                                                   Ui.Click(f, "ButtonUpdate")
-                                                  Assert.Equal(paso, fila().Cells("status").Value)
-                                                  lista.CurrentCell = lista(0, fila().Index)
+                                                  Assert.Equal(paso, lista.Rows(fila()).Cells("status").Value)
+                                                  lista.CurrentCell = lista(0, fila())
                                                   Ui.Click(f, "ButtonPay")
                                                   Assert.Equal(paso = "Posted", f.IsDisposed OrElse Not f.Visible)
                                               Next
