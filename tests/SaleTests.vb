@@ -39,13 +39,13 @@ Public Class SaleTests
     Public Sub A_card_payment_found_on_the_terminal_is_recorded_as_credit_once()
         Dim desde As DateTime = DateTime.Now.AddSeconds(-1)
         Dim tarjetas As New List(Of String), recibos As New List(Of Integer)
-        ' The terminal took one Café (2.87) by card.
-        Dim datos = JObject.Parse(IO.File.ReadAllText(Programa.BackOfficeData))
-        CType(datos("payments"), JArray).Add(JObject.FromObject(New With {.id = "PAYT1", .amount = 287, .tipAmount = 0, .taxAmount = 37,
-            .result = "SUCCESS", .cardTransaction = New With {.last4 = "4242", .cardType = "VISA", .transactionNo = "000123", .authCode = "AUTH77"}}))
-        IO.File.WriteAllText(Programa.BackOfficeData, datos.ToString())
         Ui.Run(Sub()
                    Dim v = Venta.Abrir()
+                   ' The terminal took one Café (2.87) by card (once the program, and so the back office, has started).
+                   Dim datos = JObject.Parse(IO.File.ReadAllText(Programa.BackOfficeData))
+                   CType(datos("payments"), JArray).Add(JObject.FromObject(New With {.id = "PAYT1", .amount = 287, .tipAmount = 0, .taxAmount = 37,
+                       .result = "SUCCESS", .cardTransaction = New With {.last4 = "4242", .cardType = "VISA", .transactionNo = "000123", .authCode = "AUTH77"}}))
+                   IO.File.WriteAllText(Programa.BackOfficeData, datos.ToString())
                    ' The next Café by card is not matched to the same payment: its amount is entered.
                    For Each exacto In {False, True}
                        Venta.Tocar(v, 1)
