@@ -122,7 +122,7 @@ Module Codigos
             Return (res)
         End If
 
-        For I = lon1 To longitud
+        For I = lon1 To longitud - 1
             res = res & " "
         Next
 
@@ -145,7 +145,7 @@ Module Codigos
         lon1 = Len(cadena)
         res = cadena
         If lon1 < longitud Then
-            For I = lon1 To longitud
+            For I = lon1 To longitud - 1
                 res = res & caracter
             Next
         End If
@@ -163,7 +163,7 @@ Module Codigos
             Return (res)
         End If
 
-        For I = lon1 To longitud
+        For I = lon1 To longitud - 1
             res = res & caracter
         Next
 
@@ -180,7 +180,7 @@ Module Codigos
             Return (res)
         End If
 
-        For I = lon1 To longitud
+        For I = lon1 To longitud - 1
             res = " " & res
         Next
 
@@ -197,7 +197,7 @@ Module Codigos
             Return (res)
         End If
 
-        For I = lon1 To longitud
+        For I = lon1 To longitud - 1
             res = caracter & res
         Next
 
@@ -266,10 +266,12 @@ Module Codigos
 
 
     Public Function DrawText(Text As String, ByRef TextBitmap As Bitmap) As Bitmap
-        Dim TextBrush As New SolidBrush(Color.DarkRed)
-        Dim TextFont As New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
-        Using Graphics As Graphics = Graphics.FromImage(TextBitmap)
-            Graphics.DrawString(Text, TextFont, TextBrush, 1, 1)
+        Using TextBrush As New SolidBrush(Color.DarkRed)
+            Using TextFont As New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
+                Using Graphics As Graphics = Graphics.FromImage(TextBitmap)
+                    Graphics.DrawString(Text, TextFont, TextBrush, 1, 1)
+                End Using
+            End Using
         End Using
         Return TextBitmap
     End Function
@@ -317,6 +319,8 @@ Module Codigos
                 Principal.Coneccion = "userid=" & user & ";password=" & pass & ";server=" & tdisk & ";PORT=" & port & ";database=" & db & ";Connection Timeout=300"
                 o.Close()
             Catch ex As Exception
+            Finally
+                If o IsNot Nothing Then o.Close()
             End Try
         End If
     End Sub

@@ -22,8 +22,8 @@ Public Class RulesTests
     Public Sub Padding_keeps_long_text_and_fills_short_text()
         Assert.Equal("  7", Codigos.LPAD2("7", 3, " "))
         Assert.Equal("12345", Codigos.LPAD2("12345", 3, " "))
-        Assert.Equal("ab  ", Codigos.RPAD("ab", 3))
-        Assert.Equal("00042", Codigos.LPAD("42", 4, "0"))
+        Assert.Equal("ab ", Codigos.RPAD("ab", 3))
+        Assert.Equal("0042", Codigos.LPAD("42", 4, "0"))
     End Sub
 
     <Fact>
