@@ -30,10 +30,11 @@ Module ControllerEpson
             pdPrint.DocumentName = "Bill-" & PurchaseOrder("idpurchase").ToString
             SR = New StringReader(PurchaseOrder("PrintText").ToString)
             Try
-                ' Print errors are ignored here. Only an invalid printer name produces a
+                ' Print errors and an invalid printer name both produce a
                 ' message.
                 pdPrint.Print()
             Catch ex As Exception
+                MessageBox.Show("An error occurred while printing: " & ex.Message, "Print Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             MessageBox.Show("Printer is not available.", "NORRELIX NORROLIO", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -45,6 +46,7 @@ Module ControllerEpson
     Dim ImprimirLOGO As Boolean = False
 
     Sub cmdPrint_Click()
+        RemoveHandler m_objAPI.StatusCallback, AddressOf StatusMonitoring
         AddHandler m_objAPI.StatusCallback, AddressOf StatusMonitoring
         pdPrint = New Printing.PrintDocument
         pdPrint.PrinterSettings.PrinterName = Principal.PrinterName
@@ -92,9 +94,11 @@ Module ControllerEpson
     Public Sub pdPrint_Print(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles pdPrint.PrintPage
 
         If Print_TYPEReport = "DOCRUT" Then
-            ' The type goes back to BILL once a report page is drawn, so a later print that
+            ' The type goes back to BILL once the last report page is drawn, so a later print that
             ' does not set the type again prints a bill.
-            pdPrint_PrintDOC_RUT(sender, e) : Print_TYPEReport = "BILL" : Exit Sub
+            pdPrint_PrintDOC_RUT(sender, e)
+            If Not e.HasMorePages Then Print_TYPEReport = "BILL"
+            Exit Sub
         ElseIf Print_TYPEReport = "DOC" Then
             pdPrint_PrintREGDOC(sender, e) : Exit Sub
         ElseIf Print_TYPEReport = "BILL" Then
@@ -395,6 +399,7 @@ Module ControllerEpson
                         ' Dispose of the images to free up resources
                         fullSizeImage.Dispose()
                         thumbnailImage.Dispose()
+                        imagez3.Dispose()
                     End If
 
 
@@ -585,6 +590,7 @@ Module ControllerEpson
                     ' Dispose of the images to free up resources
                     fullSizeImage.Dispose()
                     thumbnailImage.Dispose()
+                    imagez3.Dispose()
                 End If
 
 
