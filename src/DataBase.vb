@@ -177,7 +177,7 @@ Module DataBase
 
         Dim fecha As String
 
-        SQL = "SELECT '01/'||to_char(SYSDATE,'MM/yyyy') From Dual "
+        SQL = "SELECT DATE_FORMAT(SYSDATE(),'01/%m/%Y') From Dual "
 
 
         fecha = DatabaseSql.ExecuteFunctionString(SQL)
@@ -191,7 +191,7 @@ Module DataBase
 
         Dim fecha As String
 
-        SQL = "SELECT  format(LAST_DAY(SYSDATE()),'dd/mm/yyyy') From Dual "
+        SQL = "SELECT  DATE_FORMAT(LAST_DAY(SYSDATE()),'%d/%m/%Y') From Dual "
 
 
         fecha = DatabaseSql.ExecuteFunctionString(SQL)
@@ -204,7 +204,7 @@ Module DataBase
 
         Dim ID As Double
 
-        SQL = "SELECT truncate(SYSDATE)- truncate(LAST_DAY(SYSDATE)) From Dual "
+        SQL = "SELECT DATEDIFF(SYSDATE(), LAST_DAY(SYSDATE())) From Dual "
 
 
         ID = DatabaseSql.ExecuteFunctionDouble(SQL)
@@ -292,6 +292,8 @@ Module DataBase
         VALUES (@P_IDCASHIER, @P_COMBO_ID, @P_PRODUCT_ID, @P_COMBO_PRODUCT_ID, @P_COMBO_PRODUCT_NAME, @P_COMBO_PRODUCT_QTY,@combo_product_price,@combo_product_tax_ref)
     "
 
+        Dim algunError As Boolean = False
+
         Using connection As New MySqlConnection(Principal.Coneccion)
 
             ' Open sits outside any Try, so a connection failure reaches the caller and the list
@@ -300,14 +302,15 @@ Module DataBase
 
             ' Eliminar registros existentes para el idcashier
             Using commandDelete As New MySqlCommand(sql_delete, connection)
-                ' A failed delete is shown and logged, but the inserts below still run, so old and
-                ' new rows can both be present.
+                ' A failed delete is shown and logged, and the method returns without inserting,
+                ' so the list is kept.
                 Try
                     commandDelete.Parameters.AddWithValue("@P_IDCASHIER", Principal.IdCashier.ToString)
                     commandDelete.ExecuteNonQuery()
                 Catch ex As Exception
                     MessageBox.Show("Error: " & ex.Message)
                     DatabaseSql.LOG_RECORD_NORRELIX("FATAL Error: " & sql_delete & " " & GetParametersJson(commandDelete) & ex.Message, "DataBase", System.Reflection.MethodBase.GetCurrentMethod().Name)
+                    Return
                 End Try
             End Using
 
@@ -340,14 +343,17 @@ Module DataBase
                         Catch ex As Exception
                             MessageBox.Show("Error: " & ex.Message)
                             DatabaseSql.LOG_RECORD_NORRELIX("FATAL Error: " & sql_insert & " " & GetParametersJson(command) & ex.Message, "DataBase", System.Reflection.MethodBase.GetCurrentMethod().Name)
+                            algunError = True
                         End Try
                     End If
                 Next
             End Using
         End Using
 
-        ' The list is cleared even when some rows failed to insert.
-        ArregloCombos.Clear()
+        ' The list is cleared only when every row was inserted.
+        If Not algunError Then
+            ArregloCombos.Clear()
+        End If
 
     End Sub
 
@@ -617,8 +623,7 @@ Module DataBase
     End Function
 
     ''' <summary>
-    ''' Because AND binds before OR, status 'All' makes the OR branch match every row of the table,
-    ''' including rows of other cash registers. Any other status lists only this register's rows
+    ''' Status 'All' lists every row of this cash register. Any other status lists only this register's rows
     ''' whose acknowledged equals that text, newest id first.
     ''' </summary>
     Function GetWebSRMErrors(Optional status As String = "No") As List(Of Dictionary(Of String, String))
@@ -629,7 +634,7 @@ Module DataBase
                            FROM pos_websrm_error_log
                           WHERE cash_Registers_id = @idcashier
                             AND acknowledged = @status    
-                             or  @status     = 'All'
+                             or  (@status     = 'All' AND cash_Registers_id = @idcashier)
                        ORDER BY id DESC
                          "
         Dim results As New List(Of Dictionary(Of String, String))
