@@ -3,6 +3,7 @@ Imports MySql.Data
 Imports MySql.Data.MySqlClient
 
 Module DatabaseSql
+    <ThreadStatic> Private _logEnCurso As Boolean
     ''' <summary>
     ''' Returns 0 on success and -1 if either opening the connection or running the statement fails.
     ''' Unlike ExecuteInserts it shows no message and writes no log, so the caller must check the
@@ -114,7 +115,14 @@ Module DatabaseSql
             If cmd.Connection.State = ConnectionState.Closed Then cmd.Connection.Open()
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            LOG_RECORD_NORRELIX($"SQL Execution Error: {ex.Message}", cmd.CommandText, System.Reflection.MethodBase.GetCurrentMethod().Name)
+            If Not _logEnCurso Then
+                _logEnCurso = True
+                Try
+                    LOG_RECORD_NORRELIX($"SQL Execution Error: {ex.Message}", cmd.CommandText, System.Reflection.MethodBase.GetCurrentMethod().Name)
+                Finally
+                    _logEnCurso = False
+                End Try
+            End If
         Finally
             If cmd.Connection IsNot Nothing AndAlso cmd.Connection.State = ConnectionState.Open Then
                 cmd.Connection.Close()
@@ -354,7 +362,7 @@ Module DatabaseSql
 
     Function ChequearInternet() As Boolean
         Dim _RESULTADO As Integer
-        Dim psql = "select app_get_chequearInternet from dual"
+        Dim psql = "select app_get_chequearInternet() from dual"
         _RESULTADO = ExecuteFunctionDouble(psql)
         ' True only for a positive result. A failed query returns 0 and so reads as no internet.
         Return _RESULTADO > 0
@@ -636,7 +644,7 @@ Module DatabaseSql
     End Function
     Function GetRedondeoCanada(ByVal V_TOTAL As Double) As Double
         Dim _RESULTADO As Double
-        Dim psql = "select app_get_GetRedondeoCanada( " & V_TOTAL & ") from dual"
+        Dim psql = "select app_get_GetRedondeoCanada( " & V_TOTAL.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") from dual"
         _RESULTADO = ExecuteFunctionDouble(psql)
         Return _RESULTADO
     End Function
@@ -1045,7 +1053,7 @@ Module DatabaseSql
 
         ' The creator is always the current user's full name, and the source is always 'Local
         ' Store'.
-        Dim psql = "call APP_ORDER_CrearOrder (" & PPersonID & ",'" & SqlText(PdateDelivery) & "','" & SqlText(PDescription) & "'," & PTotal & "," & PItems & ",'" & SqlText(Principal.CurrentUser.full_name) & "','Local Store')"
+        Dim psql = "call APP_ORDER_CrearOrder (" & PPersonID & ",'" & SqlText(PdateDelivery) & "','" & SqlText(PDescription) & "'," & PTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & PItems & ",'" & SqlText(Principal.CurrentUser.full_name) & "','Local Store')"
         ExecuteProcedure(psql)
     End Sub
     Sub CrearCalculatorCuts(ByVal PidCashier As Integer, ByVal PID As Integer, ByVal PidUser As String)
@@ -1091,7 +1099,7 @@ Module DatabaseSql
         Dim nPidOPEN As Integer
         nPidOPEN = ObtenerUltimoCierreParcial(IDCASHIER, PID) + 1
 
-        psql = "call NORRELIX_CREATE_WITHDRAWAL('" & SqlText(CODUSUARIO) & "'," & IDCASHIER & "," & PAMOUNT & "," & PID & ",'" & SqlText(pdesc) & "'," & PIDCATE & "); "
+        psql = "call NORRELIX_CREATE_WITHDRAWAL('" & SqlText(CODUSUARIO) & "'," & IDCASHIER & "," & PAMOUNT.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & PID & ",'" & SqlText(pdesc) & "'," & PIDCATE & "); "
         ExecuteProcedure(psql)
     End Sub
     Sub CerrarCajaActual(ByVal IDCASHIER As Integer, ByVal CODUSUARIO As String, ByVal CashPerdido As Double, ByVal UserComentario As String)
@@ -1233,7 +1241,7 @@ Module DatabaseSql
         ' row to the machine that ran the save, and the Get... lookups that take PMachine find the
         ' row by that name. Text values here are escaped by doubling single quotes, not through
         ' SqlText.
-        Dim psql = "update POS_cashiers set  URL='" & Replace(url, "'", "''") & "', folder ='" & Replace(folder, "'", "''") & "', ejex ='" & Replace(ejex, "'", "''") & "', ejey='" & Replace(ejey, "'", "''") & "',  IDSUC='" & Replace(TextSuc, "'", "''") & "',MACHINE='" & Environment.MachineName.ToString() & "', FontBarcode ='" & Replace(FontBarcode, "'", "''") & "', SizeBarcode='" & Replace(SizeBarcode, "'", "''") & "',PrinterLogoPath ='" & Replace(PrinterLogoPath, "'", "''") & "' , ThanksLogoPath  ='" & Replace(ThanksLogoPath, "'", "''") & "', CompanyLogoPath ='" & Replace(CompanyLogo, "'", "''") & "' , headerReceipt ='" & Replace(L_ReceiptHeader, "'", "''") & "' ,LogoCompanybmppath='" & Replace(LogoCompanyBMP, "'", "''") & "'  ,FileStock=' " & Replace(FileStock, "'", "''") & "' , FileSoundEcommers='" & Replace(FileSoundEcommers, "'", "''") & "' , EnableShopify='" & Replace(EnableShopify, "'", "''") & "'   where idcashier= '" & Replace(IDCASHIER, "'", "''") & "'"
+        Dim psql = "update POS_cashiers set  URL='" & Replace(url, "'", "''") & "', folder ='" & Replace(folder, "'", "''") & "', ejex ='" & Replace(ejex, "'", "''") & "', ejey='" & Replace(ejey, "'", "''") & "',  IDSUC='" & Replace(TextSuc, "'", "''") & "',MACHINE='" & Environment.MachineName.ToString() & "', FontBarcode ='" & Replace(FontBarcode, "'", "''") & "', SizeBarcode='" & Replace(SizeBarcode, "'", "''") & "',PrinterLogoPath ='" & Replace(PrinterLogoPath, "'", "''") & "' , ThanksLogoPath  ='" & Replace(ThanksLogoPath, "'", "''") & "', CompanyLogoPath ='" & Replace(CompanyLogo, "'", "''") & "' , headerReceipt ='" & Replace(L_ReceiptHeader, "'", "''") & "' ,LogoCompanybmppath='" & Replace(LogoCompanyBMP, "'", "''") & "'  ,FileStock='" & Replace(FileStock, "'", "''") & "' , FileSoundEcommers='" & Replace(FileSoundEcommers, "'", "''") & "' , EnableShopify='" & Replace(EnableShopify, "'", "''") & "'   where idcashier= '" & Replace(IDCASHIER, "'", "''") & "'"
 
         ' This runs after the quote doubling and doubles every backslash in the whole statement,
         ' because MySQL reads a backslash inside a string literal as an escape by default. A
