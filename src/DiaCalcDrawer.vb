@@ -27,9 +27,9 @@ Public Class DiaCalcDrawer
         Counting += Val(TextBox9.Text) * 0.1
         Counting += Val(TextBox10.Text) * 0.05
         Counting += Val(TextBox11.Text) * 0.01
-        TotalLAbel.Text = Counting
-        ' Only the difference is rounded to 2 places. The Double total can show binary residue
-        ' from the 0.1 and 0.05 terms.
+        TotalLAbel.Text = Math.Round(Counting, 2)
+        ' The total and the difference are rounded to 2 places, so the Double does not show binary
+        ' residue from the 0.1 and 0.05 terms.
         Diff.Text = Math.Round(Counting - DatabaseSql.TotalCurrentCash(Principal.IdCashier, Principal.PID), 2)
         ' Only the exact text "0" stays white. Blank text, "00" or any other value turns the box
         ' gray.
@@ -221,8 +221,10 @@ Public Class DiaCalcDrawer
             If f.ShowDialog() = DialogResult.OK Then
                 ' SaveCalculator shows its own confirmation, so the user is asked twice here.
                 SaveCalculator()
-                DialogResult = DialogResult.OK
-                Close()
+                If Salvado Then
+                    DialogResult = DialogResult.OK
+                    Close()
+                End If
             End If
         End If
         f.Dispose()
