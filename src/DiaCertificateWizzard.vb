@@ -301,11 +301,12 @@ Public Class DiaCertificateWizzard
                     ' Obtener el valor de la columna "id" de la fila seleccionada
                     If DataGridView2.CurrentRow.Cells(0).Value.ToString() <> "" Then
                         If Codigos.YesNo("Êtes - vous sûr de vouloir créer l'utilisateur depuis WEB-SRM ?") Then
+                            Dim selectedUserName As String = CStr(DataGridView2.CurrentRow.Cells(1).Value)
                             Dim result As Boolean = CreateUserWEBSRM(DataGridView2.CurrentRow.Cells(0).Value.ToString())
                             If result Then
-                                Codigos.ShowMensaje(DataBase.GetLabel("msg_UserCreatedOnWEBSRM", {CStr(DataGridView2.CurrentRow.Cells(1).Value)}))
+                                Codigos.ShowMensaje(DataBase.GetLabel("msg_UserCreatedOnWEBSRM", {selectedUserName}))
                             Else
-                                Codigos.ShowMensaje(DataBase.GetLabel("mgb_CreatingUserOnWEBSRM_errors", {CStr(DataGridView2.CurrentRow.Cells(1).Value)}))
+                                Codigos.ShowMensaje(DataBase.GetLabel("mgb_CreatingUserOnWEBSRM_errors", {selectedUserName}))
                             End If
                             Dim _DiaPopUp As New DiaPopUp()
                             _DiaPopUp.WEBSRMERRORSacknowledged = "All"
