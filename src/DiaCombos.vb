@@ -27,8 +27,8 @@ Public Class DiaCombos
         Dim step_products As Integer
     End Structure
 
-    Private ArrayCombosConfig As List(Of Combos_Config)
-    Private ArregloProductos As List(Of Products)
+    Private ArrayCombosConfig As List(Of Combos_Config) = New List(Of Combos_Config)
+    Private ArregloProductos As List(Of Products) = New List(Of Products)
 
     ''' <summary>
     ''' Comma-separated category ids, and each entry may carry spaces or single quotes. Must not be
@@ -296,7 +296,7 @@ Public Class DiaCombos
                         If TypeOf labelControl Is Label Then
                             Dim label As Label = DirectCast(labelControl, Label)
                             If label.Tag.Equals(selectedLabel.Tag) Then
-                                label.BackColor = Color.Black ' Color de fondo seleccionado
+                                label.BackColor = Color.Lime ' Color de fondo seleccionado
                             Else
                                 label.BackColor = Color.Black ' Color de fondo por defecto
                             End If
@@ -416,7 +416,7 @@ Public Class DiaCombos
         Max_products = Max_products - GetTotalQuantity(category_id)
         Dim pos As Integer = 0
 
-        For i As Integer = ComboProductsMin To Max_products Step ComboProductsStep
+        For i As Integer = ComboProductsMin To Max_products Step If(ComboProductsStep = 0, 1, ComboProductsStep)
             ' 0 is never offered as a quantity.
             If i <> 0 Then
                 Dim btn As New Button()
