@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports DevComponents.DotNetBar.Keyboard
 
 Public Class DiaCreatePersonas
@@ -9,12 +10,11 @@ Public Class DiaCreatePersonas
     End Sub
 
     Private Sub ButtonX4_Click_1(sender As Object, e As EventArgs) Handles OK_Button.Click
-        ' Length counts every character, including parentheses and dashes that are stripped below,
-        ' so "(555)12-34" passes with seven digits.
-        If PHONE.Text.Length >= 10 Then
+        ' Only digits are counted, so parentheses, dashes and spaces do not make up the length.
+        If PHONE.Text.Count(AddressOf Char.IsDigit) >= 10 Then
             Dim id As Integer
             id = NORRELIX_CMS.CreateContactCMS(LName.Text, FamilyName.Text, PHONE.Text)
-            ' A zero or negative id still closes the dialog with OK, but nothing is added to the
+            ' The dialog closes with OK only when a contact was created and added to the
             ' main screen's lists.
             If id > 0 Then
                 Dim contact As Principal.Contacts
@@ -30,9 +30,11 @@ Public Class DiaCreatePersonas
                 Principal.NORRELIX_ContactsList.Add(contact)
                 Principal.ContactNames.AutoCompleteCustomSource.Add(contact.first_name)
                 Principal.ContactPhones.AutoCompleteCustomSource.Add(contact.phone)
+                DialogResult = DialogResult.OK
+                Close()
+            Else
+                ShowError("Contact not created")
             End If
-            DialogResult = DialogResult.OK
-            Close()
         Else
             ShowError("Number Incompleted")
         End If
