@@ -68,7 +68,7 @@ Public Class DiaFindPersonas
         LlenarFaces()
 
         ' OK starts disabled in the designer and is enabled only after a row with a nonzero id is
-        ' clicked. Nothing here disables it again.
+        ' clicked. Each search disables it again.
         If VIdPersona <> 0 Then OK_Button.Enabled = True
     End Sub
 
@@ -89,11 +89,12 @@ Public Class DiaFindPersonas
 
     End Sub
     ''' <summary>
-    ''' This also handles PHONE.KeyPress, so the search reruns on every keystroke.
+    ''' This also handles PHONE.TextChanged, so the search reruns on every edit.
     ''' </summary>
-    Private Sub ButtonX4_Click(sender As Object, e As EventArgs) Handles ButtonX4.Click, PHONE.KeyPress
+    Private Sub ButtonX4_Click(sender As Object, e As EventArgs) Handles ButtonX4.Click, PHONE.TextChanged
 
-        TouchKeyboard1.HideKeyboard()
+        If sender IsNot PHONE Then TouchKeyboard1.HideKeyboard()
+        OK_Button.Enabled = False
         ' Non-digits are stripped from both the typed text and each stored phone, so "(555)
         ' 123-4567" and "555-1234567" both become "5551234567". An empty box matches every
         ' contact.
@@ -146,9 +147,10 @@ Public Class DiaFindPersonas
         End If
     End Sub
 
-    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click, LName.KeyPress
+    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click, LName.TextChanged
 
-        TouchKeyboard1.HideKeyboard()
+        If sender IsNot LName Then TouchKeyboard1.HideKeyboard()
+        OK_Button.Enabled = False
         ' Only first_name is compared, with both sides upper-cased. An empty box lists every
         ' contact.
         Dim b As String = LName.Text.Trim.ToUpper

@@ -210,6 +210,11 @@ Public Class HoldOrderTests
                                                                                Assert.Equal(1, personas.Rows.Count)
                                                                                Assert.Equal("ROY", personas.Rows(0).Cells(2).Value)
                                                                                Elegir(personas, 0)
+                                                                               ' Typing a new search drops the choice until a row is clicked again.
+                                                                               Ui.Find(Of Control)(b, "PHONE").Text = "0000000"
+                                                                               Assert.False(Ui.Find(Of Control)(b, "OK_Button").Enabled)
+                                                                               Ui.Find(Of Control)(b, "PHONE").Text = "819 555"
+                                                                               Elegir(personas, 0)
                                                                                pedidos = DirectCast(b, DiaFindPersonas).SQL
                                                                                persona = DirectCast(b, DiaFindPersonas).VIdPersona
                                                                                Ui.Click(b, "OK_Button")
