@@ -111,6 +111,9 @@ Public Class DiaHoldOn
     End Sub
 
     Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If Me.DataGridView1.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         Me.DataGridView1.Rows(Me.DataGridView1.CurrentRow.Index).Selected = True
 
         If Me.DataGridView1.Rows(Me.DataGridView1.CurrentRow.Index).Cells(0).Value <> Nothing Then
