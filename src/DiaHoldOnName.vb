@@ -30,7 +30,7 @@ Public Class DiaHoldOnName
         Else
             ' Set before Close so the dialog returns OK instead of Cancel.
             Me.DialogResult = Windows.Forms.DialogResult.OK
-            HoldName.Text.ToUpper()
+            HoldName.Text = HoldName.Text.ToUpper()
             Me.Close()
         End If
     End Sub
