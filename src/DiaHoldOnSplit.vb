@@ -10,6 +10,7 @@ Public Class DiaHoldOnSplit
     Public TotalItemsHoldOnNameORI As Double
     Public TotalItemsHoldOnNameCOPY As Double
     Public CreatedDate As String
+    Private HoldSaveFailed As Boolean
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs)
     End Sub
@@ -54,12 +55,12 @@ Public Class DiaHoldOnSplit
         Dim Conexion_Sql As New MySql.Data.MySqlClient.MySqlConnection
         Dim Consulta_sql As String
 
-        ' The line subtotal is truncated, not rounded. For example, price 1.999 × 3 gives 5.997,
-        ' stored as 5.99. Later moves recompute qty × price without truncation.
+        ' The line subtotal is the full price × quantity, the same way later moves recompute
+        ' qty × price.
         Consulta_sql = "Select P.id,
                       JSON_UNQUOTE(JSON_EXTRACT(p.attributes, '$.name')),
                       cd.quantity,
-                      JSON_UNQUOTE(JSON_EXTRACT(p.attributes, '$.price')),       truncate(JSON_UNQUOTE(JSON_EXTRACT(p.attributes, '$.price')) * cd.quantity, 2)   From POS_Hold_ON_Det Cd,        norrelix_Products P  where p.id=cd.idproduct 
+                      JSON_UNQUOTE(JSON_EXTRACT(p.attributes, '$.price')),       JSON_UNQUOTE(JSON_EXTRACT(p.attributes, '$.price')) * cd.quantity   From POS_Hold_ON_Det Cd,        norrelix_Products P  where p.id=cd.idproduct 
                   and cd.name=@name"
 
 
@@ -214,10 +215,9 @@ Public Class DiaHoldOnSplit
         TotalItem = 0
         Dim cantidad As Double = 0
         For Each row As DataGridViewRow In Data.Rows
-            ' Val reads '.' as the decimal separator whatever the culture and stops at the first
-            ' character it cannot parse.
-            Midata = Midata + Val(Data.Rows(cantidad).Cells(4).Value.ToString)
-            TotalItem = TotalItem + Val(Data.Rows(cantidad).Cells(2).Value.ToString)
+            ' CDbl converts numeric cells directly and parses text cells with the current culture.
+            Midata = Midata + CDbl(Data.Rows(cantidad).Cells(4).Value)
+            TotalItem = TotalItem + CDbl(Data.Rows(cantidad).Cells(2).Value)
             cantidad = cantidad + 1
         Next
 
@@ -310,6 +310,7 @@ Public Class DiaHoldOnSplit
 
 
                 Catch ex As Exception
+                    HoldSaveFailed = True
                     DatabaseSql.LOG_RECORD_NORRELIX("ERROR " + Sentencia_Sql + "-> " + ex.Message, "", "")
                     MessageBox.Show("Error: " & ex.Message)
                 End Try
@@ -327,12 +328,17 @@ Public Class DiaHoldOnSplit
         ' Both item counts are set only by GetTotalGrid, so they stay 0 until the first move.
         ' Saving is refused until each side holds at least one unit.
         If Not (TotalItemsHoldOnNameORI = 0) And Not (TotalItemsHoldOnNameCOPY = 0) Then
-            ' SalvarHoldOns catches and logs its own errors, so the form still closes with OK even
-            ' if a save failed.
+            ' SalvarHoldOns catches and logs its own errors and sets HoldSaveFailed, so the form
+            ' closes with OK only if no save failed.
+            HoldSaveFailed = False
             SalvarHoldOns(HoldOnNameORI, DataGridHoldOri, TotalHoldOnNameORI, TotalItemsHoldOnNameORI)
-            SalvarHoldOns(HoldOnNameCOPY, DataGridHoldCopy, TotalHoldOnNameCOPY, TotalItemsHoldOnNameCOPY)
-            DialogResult = Windows.Forms.DialogResult.OK
-            Me.Close()
+            If Not HoldSaveFailed Then
+                SalvarHoldOns(HoldOnNameCOPY, DataGridHoldCopy, TotalHoldOnNameCOPY, TotalItemsHoldOnNameCOPY)
+            End If
+            If Not HoldSaveFailed Then
+                DialogResult = Windows.Forms.DialogResult.OK
+                Me.Close()
+            End If
         Else
             Codigos.ShowMensaje("The Holds must have at least 1 item")
         End If
