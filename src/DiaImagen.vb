@@ -37,7 +37,9 @@ Public Class DiaImagen
             If Path.Text <> Nothing And File.Exists(Path.Text) And IsImage Then
                 ' The file may exist yet not open as an image; that case gets the same warning.
                 Try
+                    Dim Previous As System.Drawing.Image = Logo.Image
                     Logo.Image = System.Drawing.Image.FromFile(Path.Text)
+                    If Previous IsNot Nothing Then Previous.Dispose()
                 Catch ex As Exception
                     Codigos.ShowMensaje(DataBase.GetLabel("msg_Image_not_found", Nothing))
                 End Try
@@ -58,5 +60,11 @@ Public Class DiaImagen
 
     Private Sub PanelEx1_Click(sender As Object, e As EventArgs) Handles PanelEx1.Click
 
+    End Sub
+
+    Private Sub DiaImagen_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim Previous As System.Drawing.Image = Logo.Image
+        Logo.Image = Nothing
+        If Previous IsNot Nothing Then Previous.Dispose()
     End Sub
 End Class
