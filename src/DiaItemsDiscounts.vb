@@ -109,8 +109,8 @@ Public Class DiaItemsDiscounts
             Me.TextBoxX1.Text = Res
             ' The typed value is negated to match the preset buttons, so 15 becomes -15.
             Aplicar_Porcentaje(Res * -1)
-            Teclado.Dispose()
         End If
+        Teclado.Dispose()
 
 
     End Sub
@@ -538,6 +538,7 @@ Public Class DiaItemsDiscounts
         If frmConfirmacion.ShowDialog() = DialogResult.OK Then
             Reset_descuento()
         End If
+        frmConfirmacion.Dispose()
     End Sub
 
     ''' <summary>
@@ -566,7 +567,7 @@ Public Class DiaItemsDiscounts
     End Sub
 
     ''' <summary>
-    ''' Moves the whole quantity of the first Discount row with this id into Trans. That row is left
+    ''' Moves the whole quantity of the first Discount row with this id and units left into Trans. That row is left
     ''' at 0 for Eliminar_categoria to remove.
     ''' </summary>
     Private Sub AgregarIzquierdaGrid_per_IDCATE(ByVal PIDPRODUCT As String)
@@ -577,7 +578,7 @@ Public Class DiaItemsDiscounts
 
         For Each fila As DataGridViewRow In DataGridOrderDisccount.Rows
             Contador += 1
-            If DataGridOrderDisccount.Rows(Contador).Cells(0).Value = PIDPRODUCT Then
+            If DataGridOrderDisccount.Rows(Contador).Cells(0).Value = PIDPRODUCT AndAlso DataGridOrderDisccount.Rows(Contador).Cells(2).Value <> 0 Then
                 Exit For
             End If
         Next
@@ -643,7 +644,7 @@ Public Class DiaItemsDiscounts
 
             'Mueve todas las demas del Grid Original a la tabla derecha
             For contador = 0 To DataGridOrderOriginal.Rows.Count - 1
-                If DataGridOrderOriginal.Rows(DataGridOrderOriginal.CurrentRow.Index).Cells(0).Value <> Nothing Then
+                If DataGridOrderOriginal.Rows(contador).Cells(0).Value <> Nothing Then
                     AgregarDerechaGrid_per_IDCATE(DataGridOrderOriginal.Rows(contador).Cells(0).Value)
                 End If
             Next
