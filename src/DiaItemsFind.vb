@@ -249,6 +249,7 @@ Public Class DiaItemsFind
             If DiaTamano.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 insertar(BuscarIndice(DiaTamano.Selection) + 1)
             End If
+            DiaTamano.Dispose()
 
         End If
 
