@@ -8,6 +8,7 @@ Public Class DiaOpenCashiers
     Public Usuario As String
     Public PID As Integer
     Public VOpenComments As String
+    Private AperturaOK As Boolean
     Function getVGOAL()
         Return vGoal.Text
     End Function
@@ -66,7 +67,7 @@ Public Class DiaOpenCashiers
         End If
     End Sub
     Sub AbrirCaja()
-
+        AperturaOK = False
         Dim sql As String
         Dim cn As New MySql.Data.MySqlClient.MySqlConnection
         cn.ConnectionString = Principal.Coneccion
@@ -98,16 +99,19 @@ Public Class DiaOpenCashiers
             cm.Parameters.AddWithValue("@comments", If(VOpenComments, ""))
             Try
                 Dim dr As MySql.Data.MySqlClient.MySqlDataReader = cm.ExecuteReader
+                dr.Close()
+                AperturaOK = True
             Catch ex As Exception
                 ShowMensaje("Error: " & ex.Message)
                 LOG_RECORD_NORRELIX("AbrirCaja " & sql & " -> " & ex.Message, "", "")
+            Finally
+                cn.Close()
             End Try
 
 
         End If
-        ' These steps run after every branch above, including when validation only showed a
-        ' message, so PID, the stored count and the final message come from whatever state the
-        ' database already holds.
+        ' These steps run only after the procedure call above succeeded.
+        If Not AperturaOK Then Exit Sub
         PID = ObtenerPIDActualCajaAbierta(IDCASHIER)
 
         DatabaseSql.OpenCalculator(Principal.IdCashier, PID, Principal.Total100, Principal.Total050, Principal.Total020, Principal.Total010, Principal.Total005, Principal.Total002, Principal.Total001, Principal.Total0025, Principal.Total0010, Principal.Total0005, Principal.Total0001)
@@ -368,9 +372,9 @@ Public Class DiaOpenCashiers
         ' against a closing of 200.50 gives 0.25. Only the closing total is rounded to two places.
         sobrante = Val(VInitialCash.Text) - Math.Round(GetTotalCalculatorClose(IDCASHIER, ObtenerUltimoPIDCajaCerrada(IDCASHIER)), 2)
         ' Opening is blocked only when the count differs from the last closing and no comment was
-        ' entered. VOpenComments stays Nothing until TextBox12 first changes, and this test checks
-        ' only for Nothing.
-        If Val(VInitialCash.Text) <> Math.Round(GetTotalCalculatorClose(IDCASHIER, ObtenerUltimoPIDCajaCerrada(IDCASHIER)), 2) And VOpenComments Is Nothing Then
+        ' entered. VOpenComments stays Nothing until TextBox12 first changes, and this test treats
+        ' Nothing and an empty comment alike.
+        If Val(VInitialCash.Text) <> Math.Round(GetTotalCalculatorClose(IDCASHIER, ObtenerUltimoPIDCajaCerrada(IDCASHIER)), 2) And String.IsNullOrEmpty(VOpenComments) Then
             ShowMensaje("The Amount is different to the last closing The diffrent is:" & sobrante)
             ShowMensaje("You need to prompt a comment")
 
@@ -399,12 +403,12 @@ Public Class DiaOpenCashiers
                         AbrirCaja()
                         ' Setting DialogResult on a modal form closes it. This only happens after
                         ' both confirmations were accepted.
-                        DialogResult = DialogResult.OK
+                        If AperturaOK Then DialogResult = DialogResult.OK
                     End If
                     Diff.Dispose()
                 Else
                     AbrirCaja()
-                    DialogResult = DialogResult.OK
+                    If AperturaOK Then DialogResult = DialogResult.OK
                 End If
 
 
