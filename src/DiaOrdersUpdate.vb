@@ -112,7 +112,7 @@ Public Class DiaOrdersUpdate
         + " ifnull(UserUpdate,' ') , " _
         + "Delivery_Method, " _
         + " case special when 'Y' then 'Yes' else 'No' end , " _
-        + "case Status when 'P' then 'Posted' when 'X' then 'Canceled' end, " _
+        + "case Status when 'P' then 'Posted' when 'X' then 'Canceled' else ' ' end, " _
         + " po.id , ifnull(ecomid,'')" _
         + "from pos_orders po,pos_persons p  Where Order_id = @P_ORDER and p.Person_id = @P_PERSON and p.person_id =po.person_id"
 
@@ -231,7 +231,7 @@ Public Class DiaOrdersUpdate
 
                 DataGridView1.Rows(cont).Cells(0).Value = dr.GetDouble(0)
                 DataGridView1.Rows(cont).Cells(1).Value = dr.GetDouble(1)
-                DataGridView1.Rows(cont).Cells(2).Value = dr.GetString(2)
+                DataGridView1.Rows(cont).Cells(2).Value = If(dr.IsDBNull(2), "", dr.GetString(2))
                 cont = cont + 1
 
             End While
