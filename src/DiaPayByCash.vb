@@ -62,10 +62,17 @@ Public Class DiaPayByCash
             TEXTMONTOPAGADODEcimals.Enabled = False
             Principal.NORRELIX_PAYMENT_INFO = ""
         End If
+        ' Rounding applies only to CASH. It is stored in Total_Rounded and added to TOTAL, so
+        ' every later change and tip calculation uses the rounded total.
+        Dim Redondeo As Double = If(VTIPO_PAGO = "CASH", DatabaseSql.GetRedondeoCanada(TOTAL), 0)
+        Total_Rounded = Redondeo
+        Me.TotalBefore.Text = NORRELIX_MY_DECIMALFORMAT(TOTAL)
+        Me.TOTAL = Math.Round(Me.TOTAL + Redondeo, 2)
+        Me.TotalRounded.Text = NORRELIX_MY_DECIMALFORMAT(Redondeo)
         If Principal.FormaVender.NORRELIX_PROCESSING_ECOM Then
             Me.TOTAL = Me.TOTAL
-            ' This runs before the cash rounding is added further down. The tendered amount is the
-            ' unrounded TOTAL plus the tip.
+            ' This runs after the cash rounding is added above. The tendered amount is the
+            ' rounded TOTAL plus the tip.
             PaidAmount = Math.Floor(TOTAL + V_TOTAL_TIP)
             PaidAmountDecimal = Math.Round((TOTAL + V_TOTAL_TIP - PaidAmount) * 100)
             Me.Panel1.Visible = False
@@ -77,13 +84,6 @@ Public Class DiaPayByCash
             Me.actualizar()
         End If
         Me.ExtraLAbel.Text = Principal.FormaVender.NORRELIX_PROCESSING_ECOM_NAME
-        ' Rounding applies only to CASH. It is stored in Total_Rounded and added to TOTAL, so
-        ' every later change and tip calculation uses the rounded total.
-        Dim Redondeo As Double = If(VTIPO_PAGO = "CASH", DatabaseSql.GetRedondeoCanada(TOTAL), 0)
-        Total_Rounded = Redondeo
-        Me.TOTAL = Math.Round(Me.TOTAL + Redondeo, 2)
-        Me.TotalBefore.Text = NORRELIX_MY_DECIMALFORMAT(TOTAL)
-        Me.TotalRounded.Text = NORRELIX_MY_DECIMALFORMAT(Redondeo)
 
         Me.TextTip.Text = NORRELIX_MY_DECIMALFORMAT(V_TOTAL_TIP)
         Me.Vuelto.Text = NORRELIX_MY_DECIMALFORMAT(V_TOTAL_CHANGE)
@@ -192,6 +192,7 @@ Public Class DiaPayByCash
             Me.DialogResult = DialogResult.Cancel
             Me.Close()
         End If
+        dialogobtn.Dispose()
     End Sub
     Private Sub ButtonX6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX6.Click
         Me.AppendAmountDigit(1)
@@ -265,7 +266,7 @@ Public Class DiaPayByCash
         If PaidAmountDecimal = 0 Then
             Me.TEXTMONTOPAGADODEcimals.Text = "00"
         Else
-            Me.TEXTMONTOPAGADODEcimals.Text = PaidAmountDecimal.ToString
+            Me.TEXTMONTOPAGADODEcimals.Text = PaidAmountDecimal.ToString("00")
         End If
         Monto_pagado = Math.Round(PaidAmount + (PaidAmountDecimal / 100), 2)
         ' For card-like types, any excess over TOTAL is taken as tip. A total of 20.00 with 25.00
