@@ -28,6 +28,7 @@ Public Class DiaPayOther
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         ' Validation runs first. DialogResult becomes OK only when the confirmation is accepted as
         ' well.
+        Actualizar()
         If Validate_exit() Then
             Dim dr As New DiaSeguro()
             dr.Label1.Text = DataBase.GetLabel("msg_order_confirmation", Nothing)
@@ -37,6 +38,7 @@ Public Class DiaPayOther
                 Me.DialogResult = System.Windows.Forms.DialogResult.OK
                 Me.Close()
             End If
+            dr.Dispose() 'Libera recursos
         End If
     End Sub
 
@@ -206,15 +208,15 @@ Public Class DiaPayOther
                                             If Me.Total_Balance > Me.Total_Cash Then
                                                 Codigos.ShowMensaje("ERROR Remaining can not be greater than Cash")
                                             Else
-                                                ' Cash back must be strictly below the debit total;
+                                                ' Any cash back must be strictly below the debit total;
                                                 ' an equal amount is rejected.
-                                                If Me.Total_CashBack >= Me.Total_Debit Then
+                                                If Me.Total_CashBack > 0 And Me.Total_CashBack >= Me.Total_Debit Then
                                                     Codigos.ShowMensaje("ERROR CASH BACK can not be greater than Debit Transsaction")
 
                                                 Else
-                                                    ' Tips must be strictly below the combined debit and
+                                                    ' Any tip must be strictly below the combined debit and
                                                     ' credit totals.
-                                                    If (Me.Total_Tips >= (Me.Total_Debit + Me.Total_Credit)) Then
+                                                    If Me.Total_Tips > 0 And (Me.Total_Tips >= (Me.Total_Debit + Me.Total_Credit)) Then
                                                         Codigos.ShowMensaje("ERROR Tips can not be greater than debit+Credit")
                                                     Else
                                                         resp = True
