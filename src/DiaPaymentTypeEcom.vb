@@ -84,7 +84,9 @@ Public Class DiaPaymentTypeEcom
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(Principal.PhotoFilePathNorreLix & url)
             Using response As System.Net.WebResponse = request.GetResponse()
                 Using stream As IO.Stream = response.GetResponseStream()
-                    Return Image.FromStream(stream)
+                    Using img As Image = Image.FromStream(stream)
+                        Return New Bitmap(img)
+                    End Using
                 End Using
             End Using
         Catch ex As Exception
