@@ -147,13 +147,16 @@ Public Class DiaPendingTempBills
                 Dim qrCodePath As String = Principal.ReceiptsQrPath & transactionPattern & "CodeQR.Transaction" & LPAD2(orderDetails("idtrans").ToString(), 6, "0") & ".PNG"
 
                 ' Clear any previously loaded QR image
+                If QRPicture.Image IsNot Nothing Then QRPicture.Image.Dispose()
                 QRPicture.Image = Nothing
 
                 ' Check if the QR code file exists and load it into the PictureBox if found
                 If File.Exists(qrCodePath) Then
-                    ' Image.FromFile keeps the file open while the image lives, and setting
-                    ' QRPicture.Image to Nothing does not dispose the previous one.
-                    QRPicture.Image = Image.FromFile(qrCodePath)
+                    ' The image is copied so the file is not held open, and the previous one
+                    ' is disposed above before being replaced.
+                    Using loadedQr As Image = Image.FromFile(qrCodePath)
+                        QRPicture.Image = New Bitmap(loadedQr)
+                    End Using
 
                     ' Retrieve the transaction details for Revenue Quebec
                     Dim transaction As Dictionary(Of String, String) = DataBase.GetResponseTransaction(NumeroOrden)
@@ -170,6 +173,7 @@ Public Class DiaPendingTempBills
                 End If
             Else
                 ' If no order details are found, clear the UI elements
+                If QRPicture.Image IsNot Nothing Then QRPicture.Image.Dispose()
                 QRPicture.Image = Nothing
                 Quebec_NoTrans.Text = ""
                 Quebec_Date.Text = ""
