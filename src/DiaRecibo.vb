@@ -23,10 +23,11 @@ Public Class DiaRecibo
 
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim printFont As New System.Drawing.Font("Lucida Console", 9.75, FontStyle.Regular)
+        Using printFont As New System.Drawing.Font("Lucida Console", 9.75, FontStyle.Regular)
 
-        ' Dibujar la cadena de texto en el lienzo de impresión
-        e.Graphics.DrawString(Text_to_print, printFont, Brushes.Blue, 100, 100)
+            ' Dibujar la cadena de texto en el lienzo de impresión
+            e.Graphics.DrawString(Text_to_print, printFont, Brushes.Blue, 100, 100)
+        End Using
 
 
     End Sub
@@ -51,7 +52,9 @@ Public Class DiaRecibo
             QRPicture.Image = Nothing
             ' If there is no file, the QR box stays empty.
             If File.Exists(nombreArchivo) Then
-                QRPicture.Image = Image.FromFile(nombreArchivo)
+                Using img As Image = Image.FromFile(nombreArchivo)
+                    QRPicture.Image = New Bitmap(img)
+                End Using
             End If
 
             ' CARGAR DATA PSI
