@@ -22,7 +22,7 @@ Public Class DiaSetUp
         Dim Comando, nome_pc As String
         If File.Exists(Principal.ConfigConexionFile) Then
             Try
-                Dim lector As New StreamReader(Principal.ConfigConexionFile)
+                Using lector As New StreamReader(Principal.ConfigConexionFile)
                 VerificarAceptar()
                 ' Lines are read in the order OK_Button writes them: user, password, port,
                 ' database, host.
@@ -31,7 +31,7 @@ Public Class DiaSetUp
                 PORT.Text = desEncriptar(lector.ReadLine())
                 ServiceName.Text = desEncriptar(lector.ReadLine())
                 host.Text = desEncriptar(lector.ReadLine())
-                lector.Close()
+                End Using
                 Dim resultado As String = ProbarConeccion()
                 ' Only "1" counts as success; any other result leaves OK as it was.
                 If resultado = "1" Then
