@@ -124,7 +124,9 @@ Public Class DiaUserReport
                 ' under ReceiptsQrPath. If the file is missing, the picture stays empty.
                 Dim defaultImagePath As String = Principal.ReceiptsQrPath & baseName & "CodeQR.RapportUtilisateur.PNG"
 
+                Dim previousImage As Image = QRPicture.Image
                 QRPicture.Image = Nothing
+                If previousImage IsNot Nothing Then previousImage.Dispose()
                 If System.IO.File.Exists(defaultImagePath) Then
                     ' Image.FromFile keeps the file locked while the image is in use.
                     QRPicture.Image = Image.FromFile(defaultImagePath)
