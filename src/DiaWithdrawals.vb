@@ -13,7 +13,10 @@ Public Class DiaWithdrawals
     Public SqlDetail As String
     Private Sub Retirar()
 
-        monto = withdrawal.Text
+        If Not Double.TryParse(withdrawal.Text, monto) Then
+            Codigos.ShowMensaje(DataBase.GetLabel("msg_total_must_be_entered", Nothing))
+            Exit Sub
+        End If
         Dim IDCAT As Double
         Dim DIASEGURO As New DiaSeguro
 
@@ -92,7 +95,7 @@ Public Class DiaWithdrawals
         'cargar grid categorias
         Consultar(SqlHead, DataGridViewCate)
         ' Column 0 is the id and Consultar hides it. Column 1 is the name.
-        DataGridViewCate.Columns(1).Width = 200
+        If DataGridViewCate.ColumnCount > 1 Then DataGridViewCate.Columns(1).Width = 200
 
     End Sub
 
@@ -196,9 +199,13 @@ Public Class DiaWithdrawals
         Catch x As Exception
             MessageBox.Show("Error: " + x.Message)
             DatabaseSql.LOG_RECORD_NORRELIX(Sql + " -> " + x.Message, "", "")
+        Finally
+            Coneccion.Dispose()
         End Try
 
-        DataGridView1.Columns(0).Visible = False
+        If DataGridView1.ColumnCount > 0 Then
+            DataGridView1.Columns(0).Visible = False
+        End If
 
     End Sub
     ''' <summary>
@@ -212,7 +219,7 @@ Public Class DiaWithdrawals
         ' Subcategories match on the category id stored as text inside their JSON attributes.
         SqlDetail = "select id,JSON_UNQUOTE(JSON_EXTRACT(attributes, '$.name'))as name from norrelix_withdrawals_subcategories where JSON_UNQUOTE(JSON_EXTRACT(attributes, '$.withdrawals_categories_id')) = " + CStr(IDCAT) + " order by id"
         Consultar(SqlDetail, DataGridViewCateDetail)
-        DataGridViewCateDetail.Columns(1).Width = 200
+        If DataGridViewCateDetail.ColumnCount > 1 Then DataGridViewCateDetail.Columns(1).Width = 200
 
     End Sub
 

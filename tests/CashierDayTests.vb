@@ -140,6 +140,10 @@ Public Class CashierDayTests
                                                    Teclear(f, "withdrawal", "5")
                                                    Venta.Confirmar()
                                                    Ui.Click(f, "OK_Button")
+                                                   ' An empty amount is refused with a message.
+                                                   Ui.Find(Of Control)(f, "withdrawal").Text = ""
+                                                   Venta.Aceptar("DiaMensaje")
+                                                   Ui.Click(f, "OK_Button")
                                                    Ui.Click(f, "ButtonX1")
                                                End Sub)
                    Venta.Boton(v, "Button13")
