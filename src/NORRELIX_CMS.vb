@@ -38,7 +38,7 @@ Module NORRELIX_CMS
         Dim line As String = ""
 
         For Each word In words
-            If line.Length + word.Length + 1 > maxLength Then
+            If line <> "" AndAlso line.Length + word.Length + 1 > maxLength Then
                 output.Add(line.Trim())
                 line = word
             Else
@@ -227,7 +227,7 @@ Module NORRELIX_CMS
 
             Dim _combo As String
             'AGREGAR SHIPPING
-            If Order.shipment_price <> 0 And Order.shipment_qty <> 0 Then
+            If Order.shipment_price <> "" AndAlso Order.shipment_qty <> "" AndAlso Order.shipment_price <> 0 AndAlso Order.shipment_qty <> 0 Then
                 sql = "INSERT INTO POS_HOLD_ON_DET 
                            (IDPRODUCT, QUANTITY, NAME, IDCASHIER, COST, PRODUCTNAME, combo_Details,option_details) 
                            VALUES (@IDPRODUCT, @QUANTITY, @NAME, @IDCASHIER, @COST, @PRODUCTNAME, @combo_details,@option_details)"
@@ -538,7 +538,7 @@ Module NORRELIX_CMS
             _CantShipment = Order.shipment_qty
         End If
 
-        Text = Text & "##RSC##LIVRAISON: Qté:" & _CantShipment & " Total:" & NORRELIX_MY_DECIMALFORMAT(CDec(Order.shipment_price)) & vbCrLf
+        Text = Text & "##RSC##LIVRAISON: Qté:" & _CantShipment & " Total:" & NORRELIX_MY_DECIMALFORMAT(CDec(If(Order.shipment_price = "", 0, Order.shipment_price))) & vbCrLf
         Text = Text & vbCrLf
         Text = Text & "##BMC##TOTALS" & vbCrLf
         Text = Text & "##RSC##SOUSTOTAL:" & NORRELIX_MY_DECIMALFORMAT(CDec(Order.subtotal_price)) & vbCrLf
@@ -730,7 +730,7 @@ Module NORRELIX_CMS
 
         Dim result As String = ""
 
-        Dim jsonBody As String = "{""name"":""" & Name & """, ""familyname"":""" & familyname & """, ""phone"":""" & phone & """}"
+        Dim jsonBody As String = "{""name"":" & JsonConvert.ToString(Name) & ", ""familyname"":" & JsonConvert.ToString(familyname) & ", ""phone"":" & JsonConvert.ToString(phone) & "}"
 
         ' Crear la solicitud POST
         Dim request As WebRequest = WebRequest.Create(apiUrl)
