@@ -53,9 +53,11 @@ Module NORRELIX_JOURNAL
 
     ' 3. Función para borrar un elemento de la pila
     Public Sub RemoveJournalEntry(entryId As Integer)
-        Dim entryToRemove = Principal.JournalList.FirstOrDefault(Function(e) e.id = entryId)
-        If entryToRemove IsNot Nothing Then
-            Principal.JournalList.Remove(entryToRemove)
+        Dim entriesToRemove = Principal.JournalList.Where(Function(e) e.id = entryId).ToList()
+        If entriesToRemove.Any() Then
+            For Each entryToRemove In entriesToRemove
+                Principal.JournalList.Remove(entryToRemove)
+            Next
         Else
             Console.WriteLine("Entry with ID " & entryId & " not found.")
         End If
@@ -122,6 +124,8 @@ Module NORRELIX_JOURNAL
 
     End Sub
 
+    Private saveHadErrors As Boolean = False
+
     Private Sub Save(jsonString As String)
         Dim isErrors As Boolean = False
 
@@ -143,6 +147,7 @@ Module NORRELIX_JOURNAL
 
         Catch ex As Exception
             isErrors = True
+            saveHadErrors = True
             MessageBox.Show("Error: " + ex.Message)
             LOG_RECORD_NORRELIX("FATAL Error: " + SSQL + " " + GetParametersJson(_mySqlCommand) + ex.Message, "NORRELIX_MODULE", System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Try
@@ -163,10 +168,14 @@ Module NORRELIX_JOURNAL
         ' removed only after the save step runs.
         UpdateAllJournalIdPurchaseById(P_ID, P_IDPURCHASE)
         Dim jsonString As String = GetJournalsJsonByEntryId(P_ID)
+        saveHadErrors = False
         SaveJournalToDATABASE(jsonString)
-        ' Save catches and reports its own errors without throwing, so the entries are removed
-        ' whether or not the insert succeeded.
-        RemoveJournalEntry(P_ID)
+        ' Save catches and reports its own errors without throwing and records them in
+        ' saveHadErrors, so the entries are removed only when the insert succeeded.
+        isErrors = saveHadErrors
+        If Not isErrors Then
+            RemoveJournalEntry(P_ID)
+        End If
 
         Return isErrors
     End Function
