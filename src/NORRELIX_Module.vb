@@ -26,9 +26,8 @@ Module NORRELIX_Module
     ''' False.
     ''' </summary>
     Public Sub FormatAndDisplayReceipt(Text_to_print As String, RichTextBox1 As RichTextBox, Optional P_AdjustStringBySpaces As Boolean = True)
-        ' Declared outside the loop and never cleared, so it keeps the last tag found. A later
-        ' line with no tag still holds a 4-letter value here and takes that tag's colour letter
-        ' again.
+        ' Declared outside the loop and cleared for each line, so a line with no tag takes no
+        ' colour letter from an earlier line's tag.
         Dim B_FONT_TYPE_TO_APPLY As String = ""
         Dim B_COLOR_TO_APPLY As String = ""
         Dim B_COLOR As Color = Color.Black
@@ -64,6 +63,7 @@ Module NORRELIX_Module
             Dim B_PRINT_STRING As String = ""
 
             B_PRINT_STRING = line.Trim(vbCr, vbLf)
+            B_FONT_TYPE_TO_APPLY = ""
             ' Find the start and end of the format specifier
             If B_PRINT_STRING.Contains("##") Then
                 startIndex = B_PRINT_STRING.IndexOf("##") + 2
