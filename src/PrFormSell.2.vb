@@ -390,6 +390,7 @@ Partial Public Class PrFormSell
 
                             CreateJournalEntry(NORRELIX_JournalID, "Produit ajouté  ", ArregloProductos(IDX_PROD).ProductName + vbCrLf + NORRELIX_GETLogTEXTTranssactionFromDatagrid(DataGridView1, Nothing, DataGridView1.CurrentRow, GRANSUBTOTAL.ToString))
                         End If
+                        Dialogo.Dispose()
 
                     Else
                         ' A product whose IsFather is not "No" opens the size dialog, and the
@@ -400,17 +401,19 @@ Partial Public Class PrFormSell
                             'SEGUN TALLA  
                             If ArregloProductos(IDX_PROD).VariableCost = "Yes" Then
                                 Dim P As DiaNumericoDecimal = New DiaNumericoDecimal
-                                ' If the dialog returns None, the catalog price is kept. An empty
+                                ' If the dialog is not confirmed with OK, no row is added. An empty
                                 ' entry gives price 0 and EX False, so no row is added. Val reads
                                 ' the leading number, so "3.50" gives 3.5, which becomes -3.5 when
                                 ' the sign is negative.
-                                If Not P.ShowDialog = Windows.Forms.DialogResult.None Then
+                                If P.ShowDialog = Windows.Forms.DialogResult.OK Then
                                     If P.Resultado.Text <> Nothing Then
                                         PRECIO = Val(P.Resultado.Text.ToString)
                                     Else
                                         PRECIO = 0
                                         EX = False
                                     End If
+                                Else
+                                    EX = False
                                 End If
                                 P.Dispose()
                             End If
@@ -419,7 +422,7 @@ Partial Public Class PrFormSell
                             ' A row is merged only when it has the same product id and the same
                             ' signed price, so the same product at another entered price gets its
                             ' own row. Combo rows are never merged.
-                            If DataGridView1.Rows.Count > 0 And Not Extra And Not iscombo Then
+                            If DataGridView1.Rows.Count > 0 And Not Extra And Not iscombo And EX Then
                                 '' merge
                                 For CELL = 0 To DataGridView1.Rows.Count - 1
                                     If DataGridView1.Rows(CELL).Cells(0).Value = ArregloProductos(IDX_PROD).IDProduct And PRECIO = DataGridView1.Rows(CELL).Cells(5).Value Then
@@ -473,6 +476,7 @@ Partial Public Class PrFormSell
                                 insertar(BuscarIndice(DialogoHijos.Selection), DataGridView1)
 
                             End If
+                            DialogoHijos.Dispose()
 
                         End If
                     End If

@@ -39,6 +39,14 @@ Public Class SellScreenTests
                    v.DataGridView1.CurrentCell = v.DataGridView1(1, 2)
                    GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.DataGridView1, {New DataGridViewCellEventArgs(1, 2)})
                    Assert.Contains("Muffin", v.Informacion.Text)
+                   ' A price typed and then cancelled adds nothing, not even to the line at that price.
+                   Ui.Expect("DiaNumericoDecimal", Sub(f)
+                                                       Ui.Find(Of TextBox)(f, "Resultado").Text = "3.50"
+                                                       Ui.Click(f, "Cancel_Button")
+                                                   End Sub)
+                   Venta.Tocar(v, 7)
+                   Assert.Equal(4, v.DataGridView1.Rows.Count)
+                   Assert.Equal(1, CInt(Venta.Fila(v, 3).Cells(2).Value))
                    Venta.Limpiar(v)
                End Sub)
     End Sub
