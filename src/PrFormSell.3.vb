@@ -168,7 +168,7 @@ Partial Public Class PrFormSell
                                 com.ComboProducts_tax_ref = "F"
                             Else
                                 'con tax
-                                Gst_subtotal += totalcantidad
+                                Gst_subtotal += com.ComboProducts_Total
                                 com.ComboProducts_tax_ref = ""
                             End If
 
@@ -177,7 +177,7 @@ Partial Public Class PrFormSell
                                 com.ComboProducts_tax_ref += "P"
                             Else
                                 'Con Tax
-                                Qst_subtotal += totalcantidad
+                                Qst_subtotal += com.ComboProducts_Total
                             End If
                         End If
                     End If
@@ -366,7 +366,7 @@ Partial Public Class PrFormSell
         'filas vacias 
         Dim row0() As String = {"", Nothing, "", "", "", ""}
 
-        Dim rows As Object() = {row0}
+        Dim rows As Object() = row0
 
         DataGridView1.Rows.Add(rows)
     End Sub
@@ -392,13 +392,15 @@ Partial Public Class PrFormSell
             comando.Parameters.AddWithValue("@P_REVENUE_TAX_REF", P_REVENUE_TAX_REF)
             '@P_COMBO
             comando.Parameters.AddWithValue("@P_COMBO", P_COMBO)
-            ' Errors are shown and logged but not rethrown, so GenerarOrder goes on to the next
-            ' line even if one insert fails.
+            ' Errors are shown, logged and rethrown, so GenerarOrder stops before the order is
+            ' created if one insert fails.
             Dim dr As MySqlDataReader = comando.ExecuteReader()
 
         Catch ex As Exception
             MessageBox.Show("Error: " + ex.Message)
             DatabaseSql.LOG_RECORD_NORRELIX("FATAL Error: " & INSERT_POS_TEMP_PRODUCTS & " " & NORRELIX_Module.GetParametersJson(comando) & ex.Message, Me.GetType().FullName.ToString(), System.Reflection.MethodBase.GetCurrentMethod().Name)
+            conectar.Dispose()
+            Throw
 
         End Try
 

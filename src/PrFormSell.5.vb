@@ -173,27 +173,32 @@ Partial Public Class PrFormSell
                     ' The temporary table is emptied before the current grid rows are inserted, so
                     ' rows from an earlier attempt are not mixed in.
                     DatabaseSql.BorrarTemporal()
-                    For Each row As DataGridViewRow In DataGridView1.Rows
-                        ' Rows are read by index because contador is also passed on as the row
-                        ' position. Cell 7 is padded to two characters: "F" becomes "F " and "P"
-                        ' becomes " P". Any other value is passed unchanged.
-                        Dim Cantidad As String = DataGridView1.Rows(contador).Cells(7).Value
-                        If Cantidad = "F" Then
-                            Cantidad = Cantidad & " "
-                        ElseIf Cantidad = "P" Then
-                            Cantidad = " " & Cantidad
-                        End If
-                        Me.INSERT_POS_TEMP_PRODUCTS(
-                            DataGridView1.Rows(contador).Cells(0).Value,
-                            DataGridView1.Rows(contador).Cells(1).Value,
-                            DataGridView1.Rows(contador).Cells(2).Value,
-                            DataGridView1.Rows(contador).Cells(5).Value,
-                            DataGridView1.Rows(contador).Cells(6).Value,
-                            contador.ToString,
-                            Cantidad,
-                            DataGridView1.Rows(contador).Cells(8).Value)
-                        contador = contador + 1
-                    Next
+                    ' A line that fails to insert is shown and logged there; the refund is not posted.
+                    Try
+                        For Each row As DataGridViewRow In DataGridView1.Rows
+                            ' Rows are read by index because contador is also passed on as the row
+                            ' position. Cell 7 is padded to two characters: "F" becomes "F " and "P"
+                            ' becomes " P". Any other value is passed unchanged.
+                            Dim Cantidad As String = DataGridView1.Rows(contador).Cells(7).Value
+                            If Cantidad = "F" Then
+                                Cantidad = Cantidad & " "
+                            ElseIf Cantidad = "P" Then
+                                Cantidad = " " & Cantidad
+                            End If
+                            Me.INSERT_POS_TEMP_PRODUCTS(
+                                DataGridView1.Rows(contador).Cells(0).Value,
+                                DataGridView1.Rows(contador).Cells(1).Value,
+                                DataGridView1.Rows(contador).Cells(2).Value,
+                                DataGridView1.Rows(contador).Cells(5).Value,
+                                DataGridView1.Rows(contador).Cells(6).Value,
+                                contador.ToString,
+                                Cantidad,
+                                DataGridView1.Rows(contador).Cells(8).Value)
+                            contador = contador + 1
+                        Next
+                    Catch ex As Exception
+                        Exit Sub
+                    End Try
                     NORRELIX_Module.NORRELIX_PARTIAL_REFUND(Principal.Purchase_ref_modifying, GRANTOTALTPS, GRANTOTALTVQ, GRANSUBTOTAL, GRANTOTAL, "PAP", Principal.NORRELIX_TIME_ZONE, Principal.WEBSRM_TIME_ZONE)
                     ' This must stay after NORRELIX_PARTIAL_REFUND. The number read here is used for
                     ' the journal, the tax report and the printed receipt.
