@@ -157,7 +157,7 @@ Partial Public Class PrFormSell
         comando.Parameters.AddWithValue("@P_IDCASHIER", Principal.IdCashier.ToString())
         comando.Parameters.AddWithValue("P_IDPURCHASE", orden.ToString())
         ' The counter is zeroed before the query, so a failed read leaves no discounts rather than
-        ' stale ones. Entries are written from index 0.
+        ' stale ones. Entries are written from index 1, as the readers expect.
         Principal.ContadorArregloDescuentos = 0
         Try
 
@@ -169,12 +169,12 @@ Partial Public Class PrFormSell
             Dim reader As MySqlDataReader
             reader = comando.ExecuteReader()
             Do While (reader.Read())
+                Principal.ContadorArregloDescuentos = Principal.ContadorArregloDescuentos + 1
                 ' Numeric columns are read as decimals and then converted.
                 Principal.ArregloDescuentos(Principal.ContadorArregloDescuentos).idproduct = Convert.ToInt32(reader.GetDecimal(0))
                 Principal.ArregloDescuentos(Principal.ContadorArregloDescuentos).Quantity = Convert.ToDouble(reader.GetDecimal(1))
                 Principal.ArregloDescuentos(Principal.ContadorArregloDescuentos).Porcentaje = Convert.ToDouble(reader.GetDecimal(2))
                 Principal.ArregloDescuentos(Principal.ContadorArregloDescuentos).Precio = reader.GetDecimal(3)
-                Principal.ContadorArregloDescuentos = Principal.ContadorArregloDescuentos + 1
 
 
             Loop
@@ -406,6 +406,9 @@ Partial Public Class PrFormSell
                 Catch ex As Exception
                     LOG_RECORD_NORRELIX("ERROR " & SQLstring & "-> " & ex.Message, "", "")
                     Codigos.ShowError("Error: " & ex.Message)
+                    Conexion.Close()
+                    Conexion.Dispose()
+                    Return
                 End Try
                 ' After a save the screen returns to a fresh sale: ecommerce state is cleared and
                 ' insert and update are both allowed.
@@ -430,7 +433,7 @@ Partial Public Class PrFormSell
         End If
 
         ' These steps run even when the name dialog is cancelled or the grid is empty, so the
-        ' combo list and journal are cleared in every case.
+        ' combo list and journal are cleared unless the save fails.
         Conexion.Close()
         Conexion.Dispose()
         Principal.Transsaction_Open = False
@@ -611,6 +614,7 @@ Partial Public Class PrFormSell
                 Do While (reader.Read())
                     idproduct = Convert.ToInt32(reader.GetDecimal(0))
                     Quantity = Convert.ToInt32(reader.GetDecimal(1))
+                    Cost = Convert.ToDouble(reader.GetDecimal(2))
 
                     ' Pending orders are always loaded as non-combo lines.
                     InsertarProductosGridFromHoldon(idproduct, Quantity, datagridview1, Cost, 0)
