@@ -29,12 +29,12 @@ Partial Public Class PrFormSell
 
                     For Each row As StrutureCombos In ArregloCombos
                         If row.Combo_id = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(8).Value Then
-                            Combos += "##BNL##" + Codigos.LPAD2(row.Combo_Product_Qty.ToString, 7, " ") + " " + row.Combo_Product_Name
+                            Dim Linea As String = "##BNL##" + Codigos.LPAD2(row.Combo_Product_Qty.ToString, 7, " ") + " " + row.Combo_Product_Name
                             ' A combo part's total is added to its line only when it is non-zero.
                             If row.ComboProducts_Total <> 0 Then
-                                Combos = Codigos.LPAD2(Combos, 15, " ") + Codigos.LPAD2(Codigos.NORRELIX_MY_DECIMALFORMAT(row.ComboProducts_Total.ToString), 8, " ") + "$"
+                                Linea = Codigos.LPAD2(Linea, 15, " ") + Codigos.LPAD2(Codigos.NORRELIX_MY_DECIMALFORMAT(row.ComboProducts_Total.ToString), 8, " ") + "$"
                             End If
-                            Combos += vbCrLf
+                            Combos += Linea + vbCrLf
                         End If
                     Next
 
