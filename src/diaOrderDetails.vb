@@ -50,10 +50,12 @@ Public Class DiaOrderDetails
     End Sub
 
     Private Sub ButtonX5_Click(sender As Object, e As EventArgs) Handles ButtonX5.Click
+        If Order Is Nothing Then Exit Sub
         NORRELIX_CMS.NORRELIX_AcknowledgeWebOrder(Order.id)
     End Sub
 
     Private Sub ButtonX6_Click(sender As Object, e As EventArgs) Handles ButtonX6.Click
+        If Order Is Nothing Then Exit Sub
         Dim wP As String
         wP &= NORRELIX_CMS.WebOrderToText(Order)
         wP &= Codigos.LPAD2("=", 36, "=") & vbCrLf
