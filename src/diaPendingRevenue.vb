@@ -145,10 +145,14 @@ Public Class DiaPendingRevenue
                 Dim qrFilePath As String = Principal.ReceiptsQrPath & Identificador_Cajero & "CodeQR.Transaction" & folio_carga2 & UpdatedRegistros_idtrans_version & ".PNG"
 
                 ' Limpiar QRPicture.Image antes de intentar cargar un nuevo archivo
+                Dim oldQr As Image = QRPicture.Image
                 QRPicture.Image = Nothing
+                If oldQr IsNot Nothing Then oldQr.Dispose()
 
                 If IO.File.Exists(qrFilePath) Then
-                    QRPicture.Image = Image.FromFile(qrFilePath)
+                    Using loadedQr As Image = Image.FromFile(qrFilePath)
+                        QRPicture.Image = New Bitmap(loadedQr)
+                    End Using
                 End If
 
                 Dim responsetrans As Dictionary(Of String, String) = DataBase.GetResponseTransaction(NumeroOrden)
