@@ -380,7 +380,6 @@ Module ControllerEpson
 
                     ' Check if the file exists
                     If IO.File.Exists(filePath) Then
-                        Dim imagez3 As Image = Image.FromFile(filePath)
                         YPositon += counter * 6
                         ' Load the image from file
                         Dim fullSizeImage As Image = Image.FromFile(filePath)
@@ -399,7 +398,6 @@ Module ControllerEpson
                         ' Dispose of the images to free up resources
                         fullSizeImage.Dispose()
                         thumbnailImage.Dispose()
-                        imagez3.Dispose()
                     End If
 
 
@@ -556,7 +554,6 @@ Module ControllerEpson
 
                 ' Check if the file exists
                 If IO.File.Exists(filePath) Then
-                    Dim imagez3 As Image = Image.FromFile(filePath)
                     Left += counter * 6
                     ' Load the image from file
                     Dim fullSizeImage As Image = Image.FromFile(filePath)
@@ -590,7 +587,6 @@ Module ControllerEpson
                     ' Dispose of the images to free up resources
                     fullSizeImage.Dispose()
                     thumbnailImage.Dispose()
-                    imagez3.Dispose()
                 End If
 
 
