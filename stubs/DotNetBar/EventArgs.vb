@@ -7,7 +7,7 @@ Namespace DevComponents.DotNetBar
         Inherits EventArgs
     End Class
 
-    ' Only the parameter type of a handler that nothing raises (PrFormSell.5.vb TabControl2_SelectedTabChanged).
+    ' Only the parameter type of a handler that nothing raises (PrFormSell.Buttons.vb TabControl2_SelectedTabChanged).
     Public Class TabStripTabChangedEventArgs
         Inherits EventArgs
     End Class
