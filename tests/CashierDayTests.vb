@@ -117,7 +117,7 @@ Public Class CashierDayTests
                    Venta.Boton(v, "Button10")
                End Sub)
         Assert.Equal(antes + 1, CLng(Programa.Valor("SELECT COUNT(*) FROM pos_calculator_cuts")))
-        Assert.Equal("100.75|" & Texto(Math.Round(100.75 - attendu, 2)), Programa.Valor("SELECT CONCAT(Total, '|', cashdiff + 0) FROM pos_calculator_cuts WHERE idcashier = 1 AND Total = 100.75 ORDER BY Recorddate DESC LIMIT 1"))
+        Assert.Equal(CDec(Math.Round(100.75 - attendu, 2)), CDec(Programa.Valor("SELECT cashdiff FROM pos_calculator_cuts WHERE idcashier = 1 AND Total = 100.75 ORDER BY Recorddate DESC LIMIT 1")))
     End Sub
 
     <Fact>
