@@ -170,11 +170,15 @@ Public Class DiaReciboFind
                 ' Example: cashier 3, order 120, id "A123456" and version 2 give ReceiptsQrPath &
                 ' "3.120.CodeQR.TransactionA123456-2.PNG".
                 Dim pathString As String = Principal.ReceiptsQrPath & folderName & "CodeQR.Transaction" & NewIdPurchase & refundText + ".PNG"
+                Dim oldQr As Image = QRPicture.Image
                 QRPicture.Image = Nothing
+                If oldQr IsNot Nothing Then oldQr.Dispose()
                 ' A missing QR file leaves the picture empty instead of raising an error.
-                ' Image.FromFile keeps the file open for as long as the image exists.
+                ' The image is copied so the file is not held open.
                 If File.Exists(pathString) Then
-                    QRPicture.Image = Image.FromFile(pathString)
+                    Using loadedQr As Image = Image.FromFile(pathString)
+                        QRPicture.Image = New Bitmap(loadedQr)
+                    End Using
                 End If
 
 
@@ -269,9 +273,13 @@ Public Class DiaReciboFind
                 Dim folderName = Principal.IdCashier & "." & NEWPurchaseOrder("idpurchase") & "."
                 Dim pathString = (Principal.ReceiptsQrPath & folderName & "CodeQR.Transaction" & idtransGeneber & ".PNG")
 
+                Dim oldQr As Image = QRPicture2.Image
                 QRPicture2.Image = Nothing
+                If oldQr IsNot Nothing Then oldQr.Dispose()
                 If File.Exists(pathString) Then
-                    QRPicture2.Image = Image.FromFile(pathString)
+                    Using loadedQr As Image = Image.FromFile(pathString)
+                        QRPicture2.Image = New Bitmap(loadedQr)
+                    End Using
                 End If
 
 
