@@ -265,6 +265,15 @@ Module Codigos
     End Function
 
 
+    ''' <summary>
+    ''' Loads an image file as a copy in memory, so the file is not held open while the image is shown.
+    ''' </summary>
+    Public Function ImagenSinBloqueo(ruta As String) As Image
+        Using img As Image = Image.FromFile(ruta)
+            Return New Bitmap(img)
+        End Using
+    End Function
+
     Public Function DrawText(Text As String, ByRef TextBitmap As Bitmap) As Bitmap
         Using TextBrush As New SolidBrush(Color.DarkRed)
             Using TextFont As New Font("Microsoft Sans Serif", 9, FontStyle.Regular)

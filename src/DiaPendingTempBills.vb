@@ -154,9 +154,7 @@ Public Class DiaPendingTempBills
                 If File.Exists(qrCodePath) Then
                     ' The image is copied so the file is not held open, and the previous one
                     ' is disposed above before being replaced.
-                    Using loadedQr As Image = Image.FromFile(qrCodePath)
-                        QRPicture.Image = New Bitmap(loadedQr)
-                    End Using
+                    QRPicture.Image = Codigos.ImagenSinBloqueo(qrCodePath)
 
                     ' Retrieve the transaction details for Revenue Quebec
                     Dim transaction As Dictionary(Of String, String) = DataBase.GetResponseTransaction(NumeroOrden)

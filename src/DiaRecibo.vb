@@ -52,9 +52,7 @@ Public Class DiaRecibo
             QRPicture.Image = Nothing
             ' If there is no file, the QR box stays empty.
             If File.Exists(nombreArchivo) Then
-                Using img As Image = Image.FromFile(nombreArchivo)
-                    QRPicture.Image = New Bitmap(img)
-                End Using
+                QRPicture.Image = Codigos.ImagenSinBloqueo(nombreArchivo)
             End If
 
             ' CARGAR DATA PSI

@@ -176,9 +176,7 @@ Public Class DiaReciboFind
                 ' A missing QR file leaves the picture empty instead of raising an error.
                 ' The image is copied so the file is not held open.
                 If File.Exists(pathString) Then
-                    Using loadedQr As Image = Image.FromFile(pathString)
-                        QRPicture.Image = New Bitmap(loadedQr)
-                    End Using
+                    QRPicture.Image = Codigos.ImagenSinBloqueo(pathString)
                 End If
 
 
@@ -277,9 +275,7 @@ Public Class DiaReciboFind
                 QRPicture2.Image = Nothing
                 If oldQr IsNot Nothing Then oldQr.Dispose()
                 If File.Exists(pathString) Then
-                    Using loadedQr As Image = Image.FromFile(pathString)
-                        QRPicture2.Image = New Bitmap(loadedQr)
-                    End Using
+                    QRPicture2.Image = Codigos.ImagenSinBloqueo(pathString)
                 End If
 
 

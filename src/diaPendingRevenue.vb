@@ -150,9 +150,7 @@ Public Class DiaPendingRevenue
                 If oldQr IsNot Nothing Then oldQr.Dispose()
 
                 If IO.File.Exists(qrFilePath) Then
-                    Using loadedQr As Image = Image.FromFile(qrFilePath)
-                        QRPicture.Image = New Bitmap(loadedQr)
-                    End Using
+                    QRPicture.Image = Codigos.ImagenSinBloqueo(qrFilePath)
                 End If
 
                 Dim responsetrans As Dictionary(Of String, String) = DataBase.GetResponseTransaction(NumeroOrden)
