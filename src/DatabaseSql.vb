@@ -644,7 +644,7 @@ Module DatabaseSql
     End Function
     Function GetRedondeoCanada(ByVal V_TOTAL As Double) As Double
         Dim _RESULTADO As Double
-        Dim psql = "select app_get_GetRedondeoCanada( " & V_TOTAL.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") from dual"
+        Dim psql = "select app_get_GetRedondeoCanada( " & CleanDotsCommas(V_TOTAL) & ") from dual"
         _RESULTADO = ExecuteFunctionDouble(psql)
         Return _RESULTADO
     End Function
@@ -1053,7 +1053,7 @@ Module DatabaseSql
 
         ' The creator is always the current user's full name, and the source is always 'Local
         ' Store'.
-        Dim psql = "call APP_ORDER_CrearOrder (" & PPersonID & ",'" & SqlText(PdateDelivery) & "','" & SqlText(PDescription) & "'," & PTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & PItems & ",'" & SqlText(Principal.CurrentUser.full_name) & "','Local Store')"
+        Dim psql = "call APP_ORDER_CrearOrder (" & PPersonID & ",'" & SqlText(PdateDelivery) & "','" & SqlText(PDescription) & "'," & CleanDotsCommas(PTotal) & "," & PItems & ",'" & SqlText(Principal.CurrentUser.full_name) & "','Local Store')"
         ExecuteProcedure(psql)
     End Sub
     Sub CrearCalculatorCuts(ByVal PidCashier As Integer, ByVal PID As Integer, ByVal PidUser As String)
@@ -1099,7 +1099,7 @@ Module DatabaseSql
         Dim nPidOPEN As Integer
         nPidOPEN = ObtenerUltimoCierreParcial(IDCASHIER, PID) + 1
 
-        psql = "call NORRELIX_CREATE_WITHDRAWAL('" & SqlText(CODUSUARIO) & "'," & IDCASHIER & "," & PAMOUNT.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & PID & ",'" & SqlText(pdesc) & "'," & PIDCATE & "); "
+        psql = "call NORRELIX_CREATE_WITHDRAWAL('" & SqlText(CODUSUARIO) & "'," & IDCASHIER & "," & CleanDotsCommas(PAMOUNT) & "," & PID & ",'" & SqlText(pdesc) & "'," & PIDCATE & "); "
         ExecuteProcedure(psql)
     End Sub
     Sub CerrarCajaActual(ByVal IDCASHIER As Integer, ByVal CODUSUARIO As String, ByVal CashPerdido As Double, ByVal UserComentario As String)
