@@ -63,7 +63,7 @@ Public Class DiaSetUp
 
     Private Sub ButtonX4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
-        Principal.Coneccion = "user id=" + userid.Text + ";password=" + password.Text + ";data source=(DESCRIPTION=(ADDRESS = ( PROTOCOL = tcp )(HOST=" + Me.host.Text + ")(PORT=" + PORT.Text + "))(CONNECT_DATA=(SERVICE_NAME=" + ServiceName.Text + ")));"
+        Principal.Coneccion = " server =" + host.Text + ";userid=" + userid.Text + ";password=" + password.Text + "; PORT=" + PORT.Text + ";database=" + ServiceName.Text
         Dim lector As New StreamWriter(Principal.ConfigConexionFile)
         ' Write order must match the read order in Dialog1_Load.
         lector.WriteLine(Encriptar(userid.Text))
