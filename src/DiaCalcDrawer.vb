@@ -110,20 +110,6 @@ Public Class DiaCalcDrawer
             TextBox11.BackColor = Color.Gray
             TextBox11.Border.BackColor = Color.Gray
         End If
-
-        ' The box text is written back on every recount, so the next opening of the dialog shows
-        ' the same count. Cancelling does not undo these values.
-        Principal.Total100 = TextBox1.Text
-        Principal.Total050 = TextBox2.Text
-        Principal.Total020 = TextBox3.Text
-        Principal.Total010 = TextBox4.Text
-        Principal.Total005 = TextBox5.Text
-        Principal.Total002 = TextBox6.Text
-        Principal.Total001 = TextBox7.Text
-        Principal.Total0025 = TextBox8.Text
-        Principal.Total0010 = TextBox9.Text
-        Principal.Total0005 = TextBox10.Text
-        Principal.Total0001 = TextBox11.Text
     End Sub
     Private Sub Dialog1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The difference is shown only when the dialog is opened to close the till.
@@ -249,7 +235,7 @@ Public Class DiaCalcDrawer
     End Sub
 
     ''' <summary>
-    ''' This saves the Principal totals, which actualizar keeps equal to the box texts.
+    ''' This copies the box texts into the Principal totals and saves them.
     ''' </summary>
     Private Sub SaveCalculator()
         Dim f As New DiaSeguro()
@@ -258,6 +244,19 @@ Public Class DiaCalcDrawer
         If f.ShowDialog() = DialogResult.OK Then
             ' Lock the boxes before writing, so the saved figures cannot be edited afterwards.
             Desabilitar()
+            ' The box text is written back only here, so the next opening of the dialog shows the
+            ' saved count, and a cancelled change leaves the previous count as it was.
+            Principal.Total100 = TextBox1.Text
+            Principal.Total050 = TextBox2.Text
+            Principal.Total020 = TextBox3.Text
+            Principal.Total010 = TextBox4.Text
+            Principal.Total005 = TextBox5.Text
+            Principal.Total002 = TextBox6.Text
+            Principal.Total001 = TextBox7.Text
+            Principal.Total0025 = TextBox8.Text
+            Principal.Total0010 = TextBox9.Text
+            Principal.Total0005 = TextBox10.Text
+            Principal.Total0001 = TextBox11.Text
             DatabaseSql.UpdateCalculator(Principal.IdCashier, Principal.PID, Principal.Total100, Principal.Total050, Principal.Total020, Principal.Total010, Principal.Total005, Principal.Total002, Principal.Total001, Principal.Total0025, Principal.Total0010, Principal.Total0005, Principal.Total0001)
             ' The cut record is created only after the counts are updated.
             DatabaseSql.CrearCalculatorCuts(Principal.IdCashier, Principal.PID, CStr(Principal.CurrentUser.id))
@@ -273,8 +272,8 @@ Public Class DiaCalcDrawer
         f.Label1.Text = "Are you sure you want to count the cash?"
         f.Text = "Cash out Confirmation"
         If f.ShowDialog() = DialogResult.OK Then
-            ' Habilitar already zeroes the boxes. actualizar then pushes the zeros into the
-            ' Principal totals.
+            ' Habilitar already zeroes the boxes. actualizar then shows the zero total; the Principal
+            ' totals keep the previous count until it is saved.
             Habilitar()
             PonerEnCero()
             actualizar()
