@@ -267,10 +267,14 @@ Public Class DiaHoldOnSplit
                     Conexion.Open()
                     ' A hold with this name for this cashier is deleted first and then inserted
                     ' again. This is how the original order's stored lines get replaced by what is
-                    ' left in its grid.
+                    ' left in its grid. The delete and the inserts share one transaction, so a failed
+                    ' insert leaves the stored hold as it was (closing the connection rolls back).
+                    Dim Transaccion = Conexion.BeginTransaction()
                     If DatabaseSql.CheckPersonaHoldOn(Principal.IdCashier, NamePersona.HoldName.Text) > 0 Then
                         Dim System_Date As String = CreatedDate
-                        DatabaseSql.BorrarHoldOn(NamePersona.HoldName.Text)
+                        Sql_Cmd = New MySql.Data.MySqlClient.MySqlCommand("DELETE FROM pos_hold_on WHERE NAME = @name; DELETE FROM pos_hold_on_det WHERE NAME = @name", Conexion)
+                        Sql_Cmd.Parameters.AddWithValue("@name", Principal.ACTUALHOLDON)
+                        Sql_Cmd.ExecuteNonQuery()
                         Sentencia_Sql = "Insert into POS_Hold_on (NAME,ITEMS,TOTAL,IDCASHIER) VALUES (upper(@name),@items,@total,@idcashier )"
                     Else
                         Sentencia_Sql = "Insert into POS_Hold_on (NAME,ITEMS,TOTAL,IDCASHIER) VALUES (upper(@name),@items,@total,@idcashier)"
@@ -284,9 +288,7 @@ Public Class DiaHoldOnSplit
 
                     'Se Inserta el detalle-------------------------------------
                     Dim cantidad1 As Integer = 0
-                    ' Each statement runs on its own, with no transaction. An exception stops the
-                    ' remaining rows, but the header and the rows already inserted stay in the
-                    ' database.
+                    ' An exception stops the remaining rows, and nothing of this save is kept.
                     For Each row As DataGridViewRow In data.Rows
 
                         Sentencia_Sql = "INSERT INTO POS_hold_on_det (IDPRODUCT,QUANTITY,NAME,IDCASHIER) " &
@@ -307,7 +309,7 @@ Public Class DiaHoldOnSplit
                     Sql_Cmd = New MySql.Data.MySqlClient.MySqlCommand("CALL NORRELIX_CREATE_HOLD_ON_TEXT(@name)", Conexion)
                     Sql_Cmd.Parameters.AddWithValue("@name", NamePersona.HoldName.Text)
                     Sql_Cmd.ExecuteNonQuery()
-
+                    Transaccion.Commit()
 
                 Catch ex As Exception
                     HoldSaveFailed = True

@@ -312,11 +312,16 @@ Partial Public Class PrFormSell
             If DataGridView1.Rows.Count > 0 Then
                 Try
                     Conexion.Open()
+                    ' The delete and the inserts share one transaction, so a failed insert leaves the
+                    ' stored hold as it was (closing the connection rolls back).
+                    Dim Transaccion = Conexion.BeginTransaction()
                     If Principal.ACTUALHOLDON <> Nothing Then
                         CREATIONDATE = Principal.HOldOnCreationDate
                         ' The old hold is removed before the header and details are inserted again
                         ' under the same name.
-                        BorrarHoldOn(Principal.ACTUALHOLDON)
+                        command = New MySqlCommand("DELETE FROM pos_hold_on WHERE NAME = @NAME; DELETE FROM pos_hold_on_det WHERE NAME = @NAME", Conexion)
+                        command.Parameters.AddWithValue("@NAME", Principal.ACTUALHOLDON)
+                        command.ExecuteNonQuery()
                     End If
 
                     SQLstring = "INSERT 
@@ -341,8 +346,6 @@ Partial Public Class PrFormSell
 
                     End If
 
-                    ' The header and detail inserts share one connection with no transaction
-                    ' around them. Rows written before an error stay.
                     command.ExecuteNonQuery()
 
                     counter = 0
@@ -399,6 +402,7 @@ Partial Public Class PrFormSell
                         ' Reset so the next row does not carry this row's JSON.
                         combo_details = "[]"
                     Next
+                    Transaccion.Commit()
                     ' The hold name is concatenated into the call text rather than passed as a
                     ' parameter, so it is escaped.
                     sp = "call NORRELIX_CREATE_HOLD_ON_TEXT('" & MySqlHelper.EscapeString(form.HoldName.Text) & "')"

@@ -142,6 +142,55 @@ Public Class HoldOrderTests
     End Sub
 
     <Fact>
+    Public Sub A_hold_saved_again_or_split_keeps_its_stored_lines_when_a_line_is_refused()
+        Dim lineas As String = "SELECT GROUP_CONCAT(idproduct, 'x', quantity ORDER BY idproduct) FROM pos_hold_on_det WHERE NAME = 'TABLE 6'"
+        Ui.Run(Sub()
+                   Dim v = Venta.Abrir()
+                   Venta.Tocar(v, 8)
+                   Venta.Tocar(v, 9)
+                   Venta.Tocar(v, 9)
+                   Guardar(v, "Table 6")
+               End Sub)
+        Dim antes = Programa.Valor(lineas)
+        ' From here the database refuses a line of juice, as it would any insert that fails.
+        Programa.Ejecutar("CREATE TRIGGER hold_line_refused BEFORE INSERT ON pos_hold_on_det FOR EACH ROW IF NEW.idproduct = 8 THEN SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'refused'; END IF")
+        Try
+            Ui.Run(Sub()
+                       Dim v = Venta.Abrir()
+                       EnLista("TABLE 6", Sub(f)
+                                              Ui.Expect("DiaHoldOnSplit", Sub(s)
+                                                                              Dim ori = Ui.Find(Of DataGridView)(s, "DataGridHoldOri")
+                                                                              ori.CurrentCell = ori(0, FilaDe(ori, 1, "Muffin"))
+                                                                              Ui.Click(s, "ButtonX6")
+                                                                              Ui.Expect("DiaHoldOnName", Sub(n) Ui.Click(n, "Ok_button"))
+                                                                              Ui.Expect("MessageBoxForm", Sub(m) m.Close())
+                                                                              Ui.Click(s, "ButtonX2")
+                                                                              Ui.Click(s, "ButtonX1")
+                                                                          End Sub)
+                                              Ui.Click(f, "ButtonX3")
+                                              Ui.Click(f, "ButtonX1")
+                                          End Sub)
+                       Venta.Boton(v, "ButtonHoldOn")
+                       Assert.Equal(antes, Programa.Valor(lineas))
+
+                       EnLista("TABLE 6", Sub(f) Ui.Click(f, "ButtonX2"))
+                       Venta.Boton(v, "ButtonHoldOn")
+                       Venta.Tocar(v, 9)
+                       Ui.Expect("DiaHoldOnName", Sub(n) Ui.Click(n, "Ok_button"))
+                       Venta.Aceptar("DiaMensaje")
+                       Venta.Boton(v, "SAVEHOLD")
+                       Assert.Equal(antes, Programa.Valor(lineas))
+                       Assert.Equal(1L, Retenidas("TABLE 6"))
+                       Venta.Limpiar(v)
+                   End Sub)
+        Finally
+            Programa.Ejecutar("DROP TRIGGER hold_line_refused")
+            Programa.Ejecutar("DELETE FROM pos_hold_on WHERE NAME = 'TABLE 6'")
+            Programa.Ejecutar("DELETE FROM pos_hold_on_det WHERE NAME = 'TABLE 6'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub A_hold_name_is_not_taken_twice_and_a_hold_is_deleted_from_the_sell_screen_or_from_the_list()
         Ui.Run(Sub()
                    Dim v = Venta.Abrir()
