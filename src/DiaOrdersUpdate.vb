@@ -504,15 +504,15 @@ Public Class DiaOrdersUpdate
     End Sub
 
     Private Sub ButtonSadFace_Click(sender As Object, e As EventArgs) Handles ButtonSadFace.Click
-        MarcarsadFace()
+        If LStatus.Text <> "Canceled" Then MarcarsadFace()
     End Sub
     Private Sub ButtonHappyFace_Click(sender As Object, e As EventArgs) Handles ButtonHappyFace.Click
-        MarcarHappyFace()
+        If LStatus.Text <> "Canceled" Then MarcarHappyFace()
 
     End Sub
     ''' <summary>
     ''' The rating writes 'H' into the same Status column that holds 'P' or 'X', so rating an order
-    ''' replaces that value.
+    ''' replaces that value; the face buttons rate only an order that is not cancelled.
     ''' </summary>
     Private Sub MarcarHappyFace()
         Dim Ord_Det As String

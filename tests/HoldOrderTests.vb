@@ -336,6 +336,8 @@ Public Class HoldOrderTests
                                                                                    Ui.Expect("DiaYesNo", Sub(y) Ui.Click(y, "OK_Button"))
                                                                                    Ui.Click(u, "BStatus")
                                                                                    Assert.Equal(paso, Ui.Find(Of Control)(u, "LStatus").Text)
+                                                                                   ' Rating a cancelled order leaves it cancelled.
+                                                                                   If paso = "Canceled" Then Ui.Click(u, "ButtonHappyFace")
                                                                                    Ui.Click(u, "ButtonX2")
                                                                                End Sub)
                                                   Ui.Click(f, "ButtonUpdate")
