@@ -246,8 +246,8 @@ Public Class DiaHoldOnSplit
 
         Dim NamePersona As New DiaHoldOnName
 
-        ' ACTUALHOLDON names the hold being saved while the name dialog checks it and BorrarHoldOn
-        ' deletes it, and gets its own value back at the end.
+        ' ACTUALHOLDON names the hold being saved while the name dialog checks it and the delete
+        ' below removes it, and gets its own value back at the end.
         Dim holdActual As String = Principal.ACTUALHOLDON
         Principal.ACTUALHOLDON = Persona
         NamePersona.HoldName.Text = Persona
