@@ -1094,6 +1094,16 @@ Module DatabaseSql
 
 
     End Sub
+    ''' <summary>
+    ''' The same two deletes on the caller's open connection, so they join its transaction and
+    ''' their errors reach the caller.
+    ''' </summary>
+    Sub BorrarHoldOn(ByVal Persona As String, ByVal Conexion As MySqlConnection)
+        Using cmd As New MySqlCommand("DELETE FROM pos_hold_on WHERE NAME = @name; DELETE FROM pos_hold_on_det WHERE NAME = @name", Conexion)
+            cmd.Parameters.AddWithValue("@name", Persona)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
     Sub NORRELIX_CREATE_WITHDRAWAL(ByVal IDCASHIER As Integer, ByVal CODUSUARIO As String, ByVal PAMOUNT As Double, ByVal PID As Integer, ByVal pdesc As String, ByVal PIDCATE As Double)
         Dim psql As String
         Dim nPidOPEN As Integer

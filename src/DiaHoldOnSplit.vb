@@ -246,8 +246,8 @@ Public Class DiaHoldOnSplit
 
         Dim NamePersona As New DiaHoldOnName
 
-        ' ACTUALHOLDON names the hold being saved while the name dialog checks it and the delete
-        ' below removes it, and gets its own value back at the end.
+        ' ACTUALHOLDON names the hold being saved while the name dialog checks it and BorrarHoldOn
+        ' deletes it, and gets its own value back at the end.
         Dim holdActual As String = Principal.ACTUALHOLDON
         Principal.ACTUALHOLDON = Persona
         NamePersona.HoldName.Text = Persona
@@ -272,9 +272,7 @@ Public Class DiaHoldOnSplit
                     Dim Transaccion = Conexion.BeginTransaction()
                     If DatabaseSql.CheckPersonaHoldOn(Principal.IdCashier, NamePersona.HoldName.Text) > 0 Then
                         Dim System_Date As String = CreatedDate
-                        Sql_Cmd = New MySql.Data.MySqlClient.MySqlCommand("DELETE FROM pos_hold_on WHERE NAME = @name; DELETE FROM pos_hold_on_det WHERE NAME = @name", Conexion)
-                        Sql_Cmd.Parameters.AddWithValue("@name", Principal.ACTUALHOLDON)
-                        Sql_Cmd.ExecuteNonQuery()
+                        DatabaseSql.BorrarHoldOn(NamePersona.HoldName.Text, Conexion)
                         Sentencia_Sql = "Insert into POS_Hold_on (NAME,ITEMS,TOTAL,IDCASHIER) VALUES (upper(@name),@items,@total,@idcashier )"
                     Else
                         Sentencia_Sql = "Insert into POS_Hold_on (NAME,ITEMS,TOTAL,IDCASHIER) VALUES (upper(@name),@items,@total,@idcashier)"

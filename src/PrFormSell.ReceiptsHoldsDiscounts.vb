@@ -319,9 +319,7 @@ Partial Public Class PrFormSell
                         CREATIONDATE = Principal.HOldOnCreationDate
                         ' The old hold is removed before the header and details are inserted again
                         ' under the same name.
-                        command = New MySqlCommand("DELETE FROM pos_hold_on WHERE NAME = @NAME; DELETE FROM pos_hold_on_det WHERE NAME = @NAME", Conexion)
-                        command.Parameters.AddWithValue("@NAME", Principal.ACTUALHOLDON)
-                        command.ExecuteNonQuery()
+                        BorrarHoldOn(Principal.ACTUALHOLDON, Conexion)
                     End If
 
                     SQLstring = "INSERT 
